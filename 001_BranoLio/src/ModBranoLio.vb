@@ -2,45 +2,9 @@ Imports System.IO
 Imports System.Text
 Imports System.Math
 Module ModBranoLio
-    Public Demonstracao As Boolean
-    Public Data_Source As String
-    Public PORTA As String
-    Public UID As String
-    Public PWD As String
-    Public CAMINHOBANCO As String
     Public CAMINHOBACKUP As String
     Public PASTABANKS As String
     Public CamRestaurar As String
-    ' STRING DE CONEXAO COM O SERVIDOR, DADOS DA CONEXAO ACOPLADO
-    Public strConexao As String
-    ' Gerar arquivo Cadastro
-    Public FichaEmpresa As StructEmpresa
-    ''' <summary>
-    ''' Fills FichaEmpresa from the EMPRESA query. If the read fails, demo values are used. The demo
-    ''' key's first part is odd, and Monta_Chave always builds an even first part, so the demo key
-    ''' never matches and demo mode stays on.
-    ''' </summary>
-    Public Sub Carrega_Empresa()
-        Dim cn As New FirebirdSql.Data.FirebirdClient.FbConnection
-        Dim dtr As FirebirdSql.Data.FirebirdClient.FbDataReader
-        Dim resp As Boolean
-        FichaEmpresa = New StructEmpresa
-        resp = Ler_RegistroSilent("Select * From EMPRESA", cn, dtr)
-        If resp = True Then
-            FichaEmpresa.Nome = dtr.Item("NOME")
-            FichaEmpresa.Cidade = dtr.Item("CIDADE")
-            FichaEmpresa.CNPJ = dtr.Item("CNPJ")
-            FichaEmpresa.Chave = dtr.Item("CHAVE")
-        Else
-            FichaEmpresa.Nome = "DEMONSTRAÇÃO DO SISTEMA"
-            FichaEmpresa.Cidade = "DEMONSTRAÇÃO"
-            FichaEmpresa.CNPJ = "00000000000000"
-            FichaEmpresa.Chave = "99991-99990"
-        End If
-        ' Reached on both paths, so the connection is closed whether or not a row was read.
-        cn.Close()
-
-    End Sub
     '''''' ROTINAS MATEMÁTICAS
 
     ''''''' Gerador de Números Randômicos
@@ -51,25 +15,6 @@ Module ModBranoLio
         Randomize()
         ' CInt rounds half to even. With the defaults, Rnd() = 0.5 gives CInt(500.5) = 500.
         subRandom = CInt(where_to_start + (upto - where_to_start + 1) * Rnd())
-    End Function
-    ''' <summary>
-    ''' Turns the assembly CodeBase URI into a Windows folder path that ends in a backslash. Callers
-    ''' append file names directly to it.
-    ''' </summary>
-    Public Function AppPath() As String
-
-        'Retorna o diretório do executável.
-
-        AppPath = System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase
-
-        AppPath = System.Text.RegularExpressions.Regex.Replace(AppPath, "file:///", String.Empty)
-
-        ' Removes the run of letters before "exe", e.g. "C:/Apps/BranoLio.exe" becomes "C:/Apps/".
-        AppPath = System.Text.RegularExpressions.Regex.Replace(AppPath, "[a-zA-Z]+.exe", String.Empty)
-
-        ' "C:/Apps/" becomes "C:\Apps\".
-        AppPath = System.Text.RegularExpressions.Regex.Replace(AppPath, "/", "\")
-
     End Function
 
     ''''''' subChrTran
@@ -146,23 +91,6 @@ Module ModBranoLio
             blnResp = CInt(CNPJ.Substring(lenCNPJ - 2, 2)) = bytDV1 * 10 + bytDV2
         End If
         subValidaCNPJ = blnResp
-    End Function
-
-    ''''''' subSoNumeros
-    ''''''' Função para retornar alfanumerico sem traços
-    Public Function SoNumeros(ByVal aText As String) As String
-        Dim aResp As String = ""
-        Dim aSubs As String = "0123456789"
-        Dim aUpper As String = aText.ToUpper
-        Dim byAt As Byte = 1
-        While byAt <= aText.Length
-            Dim chrAtu As String = aText.Substring(byAt - 1, 1)
-            If aSubs.IndexOf(chrAtu) >= 0 Then
-                aResp += chrAtu
-            End If
-            byAt += 1
-        End While
-        SoNumeros = aResp
     End Function
 
     ''''''' subFinNumero
@@ -458,55 +386,516 @@ Module ModBranoLio
         subStrToLong = CLng(strText)
     End Function
 
-    ''''''' AjustaDataAbreviada(ByVal strIdioma As String)
-    ''''''' ACERTA DATAS DO SISTEMA PARA 2 DÍGITOS DO ANO PARA SQL
-    ''''''' BUG PARA CONVERSÃO DE ANO 2029 PARA 2030 ENCONTRADO
-    ''''''' USAR SEMPRE 2 DIGITOS PARA ANO DAQUI PARA FRENTE
-    ''''''' CORRIGE PARA IDIOMA 1 | Brasil e 2 | Portugal
-    Public Sub AjustaDataAbreviada()
-        Dim sFO As System.Globalization.DateTimeFormatInfo
-        Dim objCulture As System.Globalization.CultureInfo
-        Dim appCulture As System.Globalization.CultureInfo
 
-        sFO = Threading.Thread.CurrentThread.CurrentUICulture.DateTimeFormat
-        ' The clone provides a writable copy to edit. Its format is then copied onto the live
-        ' culture.
-        objCulture = Threading.Thread.CurrentThread.CurrentCulture.Clone()
 
-        objCulture.DateTimeFormat.ShortDatePattern = "dd/MM/yy"
 
-        appCulture = Threading.Thread.CurrentThread.CurrentCulture
-        appCulture.DateTimeFormat = objCulture.DateTimeFormat
-
-        ' The UI culture becomes the same object as CurrentCulture, so any later format change
-        ' shows in both.
-        Threading.Thread.CurrentThread.CurrentUICulture = appCulture
-
-    End Sub
 
     ''' <summary>
-    ''' Returns True only if Open succeeds. Any exception gives False and the error message is
-    ''' discarded.
+    ''' Company profile record, one field per FICHACADASTRAL column. CNPJ and DDD are stored already
+    ''' formatted, not as raw digits.
+    ''' </summary>
+    Public Structure Ficha
+        Public CNPJ As String
+        Public Nome As String
+        Public Endereco As String
+        Public Numero As String
+        Public Complemento As String
+        Public Bairro As String
+        Public Cidade As String
+        Public Estado As String
+        Public Cep As String
+        Public DDD As String
+        Public Telefone As String
+        Public Contato As String
+        Public Inscricao As String
+        Public Chave As String
+        Public EMail As String
+        Public Site As String
+    End Structure
+
+#Region " DADOS DO BANCO "
+
+    Public Data_Source As String = "127.0.0.1"
+    Public UID As String = "SYSDBA"
+    Public PWD As String = "masterkey"
+    Public PORTA As String = "3050"
+    Public CAMINHOBANCO As String = ""
+
+    Public FichaEmpresa As Ficha
+
+    ''' <summary>
+    ''' Every connection helper here builds its connection from this string, so it must be set
+    ''' before any of them is called.
+    ''' </summary>
+    Public strConexao As String
+    Public strOLEDB As String
+
+
+    Public Demonstracao As Boolean = True
+
+#End Region
+
+#Region " FUNÇÕES DE CONEXÃO "
+
+    ''' <summary>
+    ''' Forces dd/MM/yyyy short dates on the calling thread only. DataSQL relies on this layout.
+    ''' </summary>
+    Public Sub AjustaDataAbreviada()
+        Dim c As System.Globalization.CultureInfo
+        ' The current culture is modified through a clone and then reassigned, rather than edited
+        ' in place.
+        c = System.Threading.Thread.CurrentThread.CurrentCulture.Clone
+        c.DateTimeFormat.ShortDatePattern = "dd/MM/yyyy"
+        c.DateTimeFormat.DateSeparator = "/"
+        System.Threading.Thread.CurrentThread.CurrentCulture = c
+    End Sub
+
+
+    ''' <summary>
+    ''' Returns True only when Open succeeds. The connection is closed again at once, so nothing
+    ''' stays open.
     ''' </summary>
     Public Function Testa_Conexao() As Boolean
-
-        Dim myconn As FirebirdSql.Data.FirebirdClient.FbConnection
-        Dim resp As Boolean
-        myconn = New FirebirdSql.Data.FirebirdClient.FbConnection
-        myconn.ConnectionString = strConexao
-        ' Tenta Conectar ao Banco
+        Dim Db As FirebirdSql.Data.FirebirdClient.FbConnection
+        Dim Ret As Boolean = False
         Try
-            myconn.Open()
-            resp = True
+            Db = New FirebirdSql.Data.FirebirdClient.FbConnection(ModBranoLio.strConexao)
+            Db.Open()
+            Ret = True
+            Db.Close()
         Catch ex As Exception
-            myconn.Close()
-            resp = False
+            MsgBox("Falha na conexão com o banco de dados!" & vbNewLine & ex.Message)
+        Finally
+            Db = Nothing
         End Try
-        Return resp
-
+        Return Ret
     End Function
 
 
+    ''' <summary>
+    ''' Guarantees a trailing backslash so callers can append a file name directly.
+    ''' </summary>
+    Public Function AppPath() As String
+        Dim Ret As String
+        Ret = Application.StartupPath
+        If Ret.EndsWith("\") = False Then
+            Ret = Ret & "\"
+        End If
+        Return Ret
+    End Function
 
+#End Region
+
+#Region " FUNÇÕES DE INFORMAÇÃO "
+
+    ''' <summary>
+    ''' Loads the first FICHACADASTRAL row into FichaEmpresa. When there is no row or the read
+    ''' fails, demonstration values are filled in instead.
+    ''' </summary>
+    Public Sub Carrega_Empresa()
+        Dim Cn As FirebirdSql.Data.FirebirdClient.FbConnection
+        Dim Dr As FirebirdSql.Data.FirebirdClient.FbDataReader
+        If Ler_Registro("Select * from FICHACADASTRAL", Cn, Dr) = False Then
+            FichaEmpresa.CNPJ = "00.000.000/0000-00"
+            FichaEmpresa.Nome = "DEMONSTRAÇÃO DO SISTEMA"
+            FichaEmpresa.Endereco = "Rua Demonstração"
+            FichaEmpresa.Numero = "1"
+            FichaEmpresa.Complemento = ""
+            FichaEmpresa.Bairro = "Centro"
+            FichaEmpresa.Cidade = "São Paulo"
+            FichaEmpresa.Estado = "SP"
+            FichaEmpresa.Cep = "01000-000"
+            FichaEmpresa.DDD = "11"
+            FichaEmpresa.Telefone = "9999-0000"
+            FichaEmpresa.Contato = "Idem"
+            FichaEmpresa.Inscricao = "Isento"
+            FichaEmpresa.Site = "http://www.seusite.com.br"
+            FichaEmpresa.EMail = "seuemail@seudominio.com.br"
+            FichaEmpresa.Chave = "9999-9991"
+        Else
+            ' Stored punctuation is stripped before formatting, so any input layout ends up in one
+            ' format.
+            FichaEmpresa.CNPJ = FormataDocumento(SoNumeros(Dr("CNPJ").ToString))
+            FichaEmpresa.Nome = Dr("NOME").ToString
+            FichaEmpresa.Endereco = Dr("ENDERECO").ToString
+            FichaEmpresa.Numero = Dr("NUMERO").ToString
+            FichaEmpresa.Complemento = Dr("COMPLEMENTO").ToString
+            FichaEmpresa.Bairro = Dr("BAIRRO").ToString
+            FichaEmpresa.Cidade = Dr("CIDADE").ToString
+            FichaEmpresa.Estado = Dr("ESTADO").ToString
+            FichaEmpresa.Cep = Dr("CEP").ToString
+            ' Digits only, wrapped in parentheses. For example, "011" becomes "(011)".
+            FichaEmpresa.DDD = "(" & SoNumeros(Dr("DDD").ToString) & ")"
+            FichaEmpresa.Telefone = Dr("TELEFONE").ToString
+            FichaEmpresa.Contato = Dr("CONTATO").ToString
+            FichaEmpresa.Inscricao = Dr("INSCRICAO").ToString
+            FichaEmpresa.Site = Dr("SITE").ToString
+            FichaEmpresa.EMail = Dr("EMAIL").ToString
+            FichaEmpresa.Chave = Dr("CHAVE").ToString
+        End If
+        ' The reader is closed before the connection it reads from.
+        If Dr IsNot Nothing Then Dr.Close()
+        Dr = Nothing
+        Cn.Close()
+        Cn = Nothing
+    End Sub
+
+#End Region
+
+#Region " FUNÇÕES DE GRAVAÇÃO "
+
+#End Region
+
+#Region " FUNÇÕES DE LEITURA "
+
+    ''' <summary>
+    ''' Returns True when the query yields at least one row, with Dr already positioned on the first
+    ''' row. Cn and Dr are handed back by reference, and the caller must close both.
+    ''' </summary>
+    Public Function Ler_Registro(ByVal SQL As String, ByRef Cn As FirebirdSql.Data.FirebirdClient.FbConnection, ByRef Dr As FirebirdSql.Data.FirebirdClient.FbDataReader) As Boolean
+        If Cn Is Nothing Then Cn = New FirebirdSql.Data.FirebirdClient.FbConnection(strConexao)
+        If Cn.State = ConnectionState.Closed Then
+            Try
+                ' A closed connection passed in is replaced by a new one. An already open
+                ' connection is reused as is.
+                Cn = New FirebirdSql.Data.FirebirdClient.FbConnection(strConexao)
+                Cn.Open()
+            Catch ex As Exception
+                MsgBox("Falha na conexão com o banco de dados!" & vbNewLine & ex.Message)
+                Return False
+            End Try
+        End If
+        Try
+            Dim myCmd As New FirebirdSql.Data.FirebirdClient.FbCommand(SQL, Cn)
+            Dr = myCmd.ExecuteReader
+            If Dr.Read Then
+                Ler_Registro = True
+            Else
+                Ler_Registro = False
+            End If
+            myCmd = Nothing
+        Catch ex As Exception
+            MsgBox("Falha na leitura!" & vbNewLine & ex.Message.ToString)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Same contract as Ler_Registro, but failures return False without showing a message.
+    ''' </summary>
+    Public Function Ler_RegistroSilent(ByVal SQL As String, ByRef Cn As FirebirdSql.Data.FirebirdClient.FbConnection, ByRef Dr As FirebirdSql.Data.FirebirdClient.FbDataReader) As Boolean
+        If Cn Is Nothing Then Cn = New FirebirdSql.Data.FirebirdClient.FbConnection(strConexao)
+        If Cn.State = ConnectionState.Closed Then
+            Try
+                Cn = New FirebirdSql.Data.FirebirdClient.FbConnection(strConexao)
+                Cn.Open()
+            Catch ex As Exception
+                Return False
+            End Try
+        End If
+        Try
+            Dim myCmd As New FirebirdSql.Data.FirebirdClient.FbCommand(SQL, Cn)
+            Dr = myCmd.ExecuteReader
+            If Dr.Read Then
+                Ler_RegistroSilent = True
+            Else
+                Ler_RegistroSilent = False
+            End If
+            myCmd = Nothing
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Unlike Ler_Registro, this does not call Read. Dr is left before the first row, so the caller
+    ''' must call Read before accessing fields.
+    ''' </summary>
+    Public Function EfetuaConsulta(ByVal SQL As String, ByRef Cn As FirebirdSql.Data.FirebirdClient.FbConnection, ByRef Dr As FirebirdSql.Data.FirebirdClient.FbDataReader) As Boolean
+        If Cn Is Nothing Then Cn = New FirebirdSql.Data.FirebirdClient.FbConnection(strConexao)
+        If Cn.State = ConnectionState.Closed Then
+            Try
+                Cn = New FirebirdSql.Data.FirebirdClient.FbConnection(strConexao)
+                Cn.Open()
+            Catch ex As Exception
+                MsgBox("Falha na conexão com o banco de dados!" & vbNewLine & ex.Message)
+                Return False
+            End Try
+        End If
+        Try
+            Dim myCmd As New FirebirdSql.Data.FirebirdClient.FbCommand(SQL, Cn)
+            Dr = myCmd.ExecuteReader
+            If Dr.HasRows Then
+                EfetuaConsulta = True
+            Else
+                EfetuaConsulta = False
+            End If
+            myCmd = Nothing
+        Catch ex As Exception
+            MsgBox("Falha na leitura!" & vbNewLine & ex.Message.ToString)
+            Return False
+        End Try
+    End Function
+
+#End Region
+
+#Region " FUNÇÕES DE DATASET "
+
+    Private Da As New FirebirdSql.Data.FirebirdClient.FbDataAdapter
+    ''' <summary>
+    ''' Fills the table NomeTabela in Ds, which must already exist. Returns True when the table ends
+    ''' up with rows.
+    ''' </summary>
+    Public Function Carrega_DataSet(ByVal SQL As String, ByRef Cn As FirebirdSql.Data.FirebirdClient.FbConnection, ByRef Ds As DataSet, ByVal NomeTabela As String) As Boolean
+        If Cn Is Nothing Then Cn = New FirebirdSql.Data.FirebirdClient.FbConnection(strConexao)
+        If Cn.State = ConnectionState.Closed Then
+            Try
+                Cn = New FirebirdSql.Data.FirebirdClient.FbConnection(strConexao)
+                Cn.Open()
+            Catch ex As Exception
+                MsgBox("Falha na conexão com o banco de dados!" & vbNewLine & ex.Message)
+                Return False
+            End Try
+        End If
+        Try
+            ' An existing table is cleared first, so Fill replaces its rows instead of appending
+            ' to them.
+            If Ds.Tables(NomeTabela) Is Nothing = False Then
+                Ds.Tables(NomeTabela).Clear()
+            End If
+            Da = New FirebirdSql.Data.FirebirdClient.FbDataAdapter(SQL, Cn)
+            Da.Fill(Ds, NomeTabela)
+            If Ds.Tables(NomeTabela).Rows.Count > 0 Then
+                Return True
+            Else
+                Return False
+            End If
+        Catch ex As Exception
+            MsgBox("Falha na leitura!" & vbNewLine & ex.Message.ToString)
+            Return False
+        Finally
+            ' The module-level adapter is disposed on every call and rebuilt on the next one.
+            Da.Dispose()
+        End Try
+    End Function
+
+#End Region
+
+#Region " OUTRAS FUNÇÕES "
+
+    ''' <summary>
+    ''' Converts a Brazilian-formatted number for SQL. Thousand dots are removed before the comma
+    ''' becomes the decimal point, so "1.234,56" becomes "1234.56".
+    ''' </summary>
+    Public Function ValorSQL(ByVal Valor As String) As String
+        Dim Ret As String
+        Ret = Replace(Valor, ".", "")
+        Ret = Replace(Ret, ",", ".")
+        Return Ret
+    End Function
+
+
+    Public Sub main()
+        Application.Run(frmMenu)
+    End Sub
+
+    Public Function WLeft(ByVal Variavel, ByVal Tamanho) As String
+        Dim Ret As String
+        Ret = Left(Variavel, Tamanho)
+        Return Ret
+    End Function
+
+    ''' <summary>
+    ''' Expects dd/MM/yyyy input and returns the value quoted as 'yyyy/MM/dd'. It works by position
+    ''' only, with no validation.
+    ''' </summary>
+    Public Function DataSQL(ByVal Data As String) As String
+        Dim sSQL As String
+        sSQL = Right(Data, 4) & "/" & Mid(Data, 4, 2) & "/" & Left(Data, 2)
+        sSQL = "'" & sSQL & "'"
+        Return sSQL
+    End Function
+
+    Public Function SoNumeros(ByVal Variavel As String) As String
+        Dim Caracter As String, i As Integer, StrNumero As String
+        StrNumero = ""
+        ' Keeps characters in their original order and drops everything that is not a digit. For
+        ' example, "12.345-6" becomes "123456".
+        For i = 1 To Len(Variavel)
+            Caracter = Mid(Variavel, i, 1)
+            If IsNumeric(Caracter) Then StrNumero = StrNumero & Caracter
+        Next
+        SoNumeros = StrNumero
+    End Function
+
+    Public Function FormataDocumento(ByVal Documento As String) As String
+        Dim TipoInscricao As String
+        Dim SaidaCpfCnpj As String
+        Dim Inscricao As String
+        Inscricao = SoNumeros(Documento)
+        If Trim(Inscricao) = "" Then
+            FormataDocumento = ""
+            Exit Function
+        End If
+        ' Only exactly 14 digits are treated as a CNPJ. Any other length is formatted as a CPF.
+        If Len(Inscricao) = 14 Then
+            TipoInscricao = "J"
+        Else
+            TipoInscricao = "F"
+        End If
+        ' De acordo com tipo da inscrição, formata
+        If UCase(TipoInscricao) = "J" Then  ' Pessoa juridica
+            ' For example, "12345678000195" becomes "12-345-678/0001-95".
+            SaidaCpfCnpj = Left(Inscricao, 2) & "-" & Mid(Inscricao, 3, 3) & "-" & Mid(Inscricao, 6, 3) & "/" & Mid(Inscricao, 9, 4) & "-" & Right(Inscricao, 2)
+        Else
+            ' pessoa fisica
+            SaidaCpfCnpj = Left(Inscricao, 3) & "-" & Mid(Inscricao, 4, 3) & "-" & Mid(Inscricao, 7, 3) & "/" & Right(Inscricao, 2)
+        End If
+        FormataDocumento = SaidaCpfCnpj
+    End Function
+
+    Public Function TestaCGC(ByVal CGC As String) As Boolean
+        Dim X As Integer
+        Dim CGCAUX As Integer
+        Dim Pos As Integer
+        ' Indexes 1 to 14 are used and index 0 is ignored. Positions not filled by the input stay
+        ' 0.
+        Dim CgcArray(14) As Integer
+        Dim dig1 As Integer
+        Dim dig2 As Integer
+        Dim Soma As Integer
+        For X = 1 To 14
+            CgcArray(X) = 0
+        Next X
+        Pos = 0
+        For X = 1 To Len(CGC)
+            If IsNumeric(Mid(CGC, X, 1)) Then
+                Pos = Pos + 1
+                ' More than 14 digits is rejected outright. Separators are skipped, so formatted
+                ' input is accepted.
+                If Pos > 14 Then
+                    TestaCGC = False
+                    Exit Function
+                End If
+                CgcArray(Pos) = Mid(CGC, X, 1)
+            End If
+        Next X
+
+        Soma = 0
+        ' Weights run 2 to 9 from the rightmost base digit, then restart at 2.
+        Soma = Soma + CgcArray(12) * 2
+        Soma = Soma + CgcArray(11) * 3
+        Soma = Soma + CgcArray(10) * 4
+        Soma = Soma + CgcArray(9) * 5
+        Soma = Soma + CgcArray(8) * 6
+        Soma = Soma + CgcArray(7) * 7
+        Soma = Soma + CgcArray(6) * 8
+        Soma = Soma + CgcArray(5) * 9
+        Soma = Soma + CgcArray(4) * 2
+        Soma = Soma + CgcArray(3) * 3
+        Soma = Soma + CgcArray(2) * 4
+        Soma = Soma + CgcArray(1) * 5
+
+        ' Remainders of 0 or 1 would give 11 or 10, so the check digit becomes 0.
+        dig1 = 11 - (Soma Mod 11)
+        If dig1 > 9 Then dig1 = 0
+
+        If dig1 <> CgcArray(13) Then
+            TestaCGC = False
+            Exit Function
+        End If
+
+        Soma = 0
+        ' The second check digit also weighs the first check digit, which is why the first must be
+        ' validated before this sum.
+        Soma = Soma + CgcArray(13) * 2
+        Soma = Soma + CgcArray(12) * 3
+        Soma = Soma + CgcArray(11) * 4
+        Soma = Soma + CgcArray(10) * 5
+        Soma = Soma + CgcArray(9) * 6
+        Soma = Soma + CgcArray(8) * 7
+        Soma = Soma + CgcArray(7) * 8
+        Soma = Soma + CgcArray(6) * 9
+        Soma = Soma + CgcArray(5) * 2
+        Soma = Soma + CgcArray(4) * 3
+        Soma = Soma + CgcArray(3) * 4
+        Soma = Soma + CgcArray(2) * 5
+        Soma = Soma + CgcArray(1) * 6
+
+        dig2 = 11 - (Soma Mod 11)
+        If dig2 > 9 Then dig2 = 0
+
+        If dig2 <> CgcArray(14) Then
+            TestaCGC = False
+            Exit Function
+        End If
+        TestaCGC = True
+    End Function
+
+
+    Public Function TestaCPF(ByVal CPF As String) As Boolean
+        Dim X As Integer
+        ' Indexes 1 to 11 are used. Unfilled positions stay 0, and more than 11 digits returns
+        ' False.
+        Dim CgcArray(11) As Integer
+        Dim dig1 As Integer
+        Dim dig2 As Integer
+        Dim Soma As Integer
+        Dim CGCAUX As Integer
+        Dim Pos As Integer
+        For X = 1 To 11
+            CgcArray(X) = 0
+        Next
+        Pos = 0
+        For X = 1 To Len(CPF)
+            If IsNumeric(Mid(CPF, X, 1)) Then
+                Pos = Pos + 1
+                If Pos > 11 Then
+                    TestaCPF = False
+                    Exit Function
+                End If
+                CgcArray(Pos) = Mid(CPF, X, 1)
+            End If
+        Next X
+        Soma = 0
+        ' Weights run 2 to 10 from the rightmost of the nine base digits.
+        Soma = Soma + CgcArray(9) * 2
+        Soma = Soma + CgcArray(8) * 3
+        Soma = Soma + CgcArray(7) * 4
+        Soma = Soma + CgcArray(6) * 5
+        Soma = Soma + CgcArray(5) * 6
+        Soma = Soma + CgcArray(4) * 7
+        Soma = Soma + CgcArray(3) * 8
+        Soma = Soma + CgcArray(2) * 9
+        Soma = Soma + CgcArray(1) * 10
+        ' Same rule as the CNPJ: a result above 9 becomes 0.
+        dig1 = 11 - (Soma Mod 11)
+        If dig1 > 9 Then dig1 = 0
+        If dig1 <> CgcArray(10) Then
+            TestaCPF = False
+            Exit Function
+        End If
+        Soma = 0
+        ' The second sum includes the first check digit with weight 2 and ends at weight 11.
+        Soma = Soma + CgcArray(10) * 2
+        Soma = Soma + CgcArray(9) * 3
+        Soma = Soma + CgcArray(8) * 4
+        Soma = Soma + CgcArray(7) * 5
+        Soma = Soma + CgcArray(6) * 6
+        Soma = Soma + CgcArray(5) * 7
+        Soma = Soma + CgcArray(4) * 8
+        Soma = Soma + CgcArray(3) * 9
+        Soma = Soma + CgcArray(2) * 10
+        Soma = Soma + CgcArray(1) * 11
+        dig2 = 11 - (Soma Mod 11)
+        If dig2 > 9 Then dig2 = 0
+        If dig2 <> CgcArray(11) Then
+            TestaCPF = False
+            Exit Function
+        End If
+        TestaCPF = True
+    End Function
+
+#End Region
 
 End Module

@@ -124,8 +124,8 @@ Partial Class frmItemCertificado
         '
         'txtQuantidade
         '
-        Me.txtQuantidade.DataType = BelneRex.WayText.TipoCampo.Numero
-        Me.txtQuantidade.EnterToTab = BelneRex.WayText.ETab.Enabled
+        Me.txtQuantidade.DataType = BelneRex.WayText.TipoCampo.Inteiro
+        Me.txtQuantidade.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtQuantidade.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtQuantidade.KeyDisabled = False
         Me.txtQuantidade.Location = New System.Drawing.Point(103, 31)
@@ -148,13 +148,13 @@ Partial Class frmItemCertificado
         Me.txtProduto.ReaOnly = False
         Me.txtProduto.Size = New System.Drawing.Size(429, 20)
         Me.txtProduto.TabIndex = 0
-        Me.txtProduto.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.Fire_Bird_2_1
+        Me.txtProduto.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
         Me.txtProduto.Way_AlturaBrowse = 0!
         Me.txtProduto.Way_ApresentarBrowse = True
         Me.txtProduto.Way_ApresentarID = True
         Me.txtProduto.Way_ColDescricao = 1
         Me.txtProduto.Way_ColId = 0
-        Me.txtProduto.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.Nenhum
+        Me.txtProduto.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.Normal
         Me.txtProduto.Way_LarguraBrowse = 600.0!
         Me.txtProduto.Way_LarguraID = 64.0!
         Me.txtProduto.Way_NomeDescricao = "Nome"
@@ -163,7 +163,7 @@ Partial Class frmItemCertificado
         Me.txtProduto.Way_SQLBuscarDescricao = "Select Id_Produto, Nome from Produtos where upper(Nome) like  upper('#DESCRICAO%')"
         Me.txtProduto.Way_SQLBuscarID = "Select Id_Produto, Nome from Produtos where Id_Produto = #ID"
         Me.txtProduto.Way_StringConexao = ""
-        Me.txtProduto.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Maiusculas
+        Me.txtProduto.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Upper
         Me.txtProduto.Way_ValorDefault = "0"
         '
         'Label3
@@ -220,7 +220,7 @@ Partial Class frmItemCertificado
         'txtId_Corrida
         '
         Me.txtId_Corrida.DataType = BelneRex.WayText.TipoCampo.Texto
-        Me.txtId_Corrida.EnterToTab = BelneRex.WayText.ETab.Enabled
+        Me.txtId_Corrida.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtId_Corrida.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtId_Corrida.KeyDisabled = False
         Me.txtId_Corrida.Location = New System.Drawing.Point(469, 36)

@@ -73,8 +73,8 @@ Partial Class frmBuscaCertificado
         'txtData1
         '
         Me.txtData1.BackColor = System.Drawing.Color.White
-        Me.txtData1.DataType = BelneRex.WayText.TipoCampo.TipoData
-        Me.txtData1.EnterToTab = BelneRex.WayText.ETab.WayNao
+        Me.txtData1.DataType = BelneRex.WayText.TipoCampo.Data
+        Me.txtData1.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtData1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtData1.KeyDisabled = False
         Me.txtData1.Location = New System.Drawing.Point(13, 66)
@@ -105,8 +105,8 @@ Partial Class frmBuscaCertificado
         'txtData2
         '
         Me.txtData2.BackColor = System.Drawing.Color.White
-        Me.txtData2.DataType = BelneRex.WayText.TipoCampo.TipoData
-        Me.txtData2.EnterToTab = BelneRex.WayText.ETab.WayNao
+        Me.txtData2.DataType = BelneRex.WayText.TipoCampo.Data
+        Me.txtData2.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtData2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtData2.KeyDisabled = False
         Me.txtData2.Location = New System.Drawing.Point(117, 66)
@@ -137,8 +137,8 @@ Partial Class frmBuscaCertificado
         'txtPedido
         '
         Me.txtPedido.BackColor = System.Drawing.Color.White
-        Me.txtPedido.DataType = BelneRex.WayText.TipoCampo.TipoTexto
-        Me.txtPedido.EnterToTab = BelneRex.WayText.ETab.WayNao
+        Me.txtPedido.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtPedido.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtPedido.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtPedido.KeyDisabled = False
         Me.txtPedido.Location = New System.Drawing.Point(298, 66)
@@ -167,8 +167,8 @@ Partial Class frmBuscaCertificado
         'txtNotaFiscal
         '
         Me.txtNotaFiscal.BackColor = System.Drawing.Color.White
-        Me.txtNotaFiscal.DataType = BelneRex.WayText.TipoCampo.TipoNumero
-        Me.txtNotaFiscal.EnterToTab = BelneRex.WayText.ETab.WayNao
+        Me.txtNotaFiscal.DataType = BelneRex.WayText.TipoCampo.Inteiro
+        Me.txtNotaFiscal.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtNotaFiscal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtNotaFiscal.KeyDisabled = False
         Me.txtNotaFiscal.Location = New System.Drawing.Point(213, 66)
@@ -196,8 +196,8 @@ Partial Class frmBuscaCertificado
         '
         'txtCorrida
         '
-        Me.txtCorrida.DataType = BelneRex.WayText.TipoCampo.TipoTexto
-        Me.txtCorrida.EnterToTab = BelneRex.WayText.ETab.WayNao
+        Me.txtCorrida.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtCorrida.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtCorrida.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCorrida.KeyDisabled = False
         Me.txtCorrida.Location = New System.Drawing.Point(404, 20)
@@ -342,13 +342,13 @@ Partial Class frmBuscaCertificado
         Me.txtCliente.ReaOnly = False
         Me.txtCliente.Size = New System.Drawing.Size(337, 20)
         Me.txtCliente.TabIndex = 0
-        Me.txtCliente.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.TipoIBPRO
+        Me.txtCliente.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
         Me.txtCliente.Way_AlturaBrowse = CType(0, Single)
         Me.txtCliente.Way_ApresentarBrowse = True
         Me.txtCliente.Way_ApresentarID = True
         Me.txtCliente.Way_ColDescricao = 1
         Me.txtCliente.Way_ColId = 0
-        Me.txtCliente.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.caNormal
+        Me.txtCliente.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.Normal
         Me.txtCliente.Way_LarguraBrowse = CType(600, Single)
         Me.txtCliente.Way_LarguraID = CType(64, Single)
         Me.txtCliente.Way_NomeDescricao = "Nome_Fantasia"
@@ -358,7 +358,7 @@ Partial Class frmBuscaCertificado
             "sia) like  UPPER('#DESCRICAO%') order by Fantasia"
         Me.txtCliente.Way_SQLBuscarID = "Select Id_Pessoa,  Fantasia as Nome_Fantasia, Nome from Pessoas where Id_Pessoa = #ID"
         Me.txtCliente.Way_StringConexao = ""
-        Me.txtCliente.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.caNormal
+        Me.txtCliente.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Normal
         Me.txtCliente.Way_ValorDefault = "0"
         '
         'panel1

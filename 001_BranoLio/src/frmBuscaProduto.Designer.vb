@@ -190,7 +190,7 @@ Partial Class frmBuscaProduto
         Me.txtFornecedor.ReaOnly = False
         Me.txtFornecedor.Size = New System.Drawing.Size(438, 20)
         Me.txtFornecedor.TabIndex = 1
-        Me.txtFornecedor.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.SqlServer
+        Me.txtFornecedor.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
         Me.txtFornecedor.Way_AlturaBrowse = 0.0!
         Me.txtFornecedor.Way_ApresentarBrowse = True
         Me.txtFornecedor.Way_ApresentarID = True
@@ -245,7 +245,7 @@ Partial Class frmBuscaProduto
         'txtCorrida
         '
         Me.txtCorrida.DataType = BelneRex.WayText.TipoCampo.Texto
-        Me.txtCorrida.EnterToTab = BelneRex.WayText.ETab.NaoAssumir
+        Me.txtCorrida.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtCorrida.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCorrida.KeyDisabled = False
         Me.txtCorrida.Location = New System.Drawing.Point(12, 62)

@@ -103,13 +103,13 @@ Partial Class frmCertificados
         Me.Busca.ReaOnly = False
         Me.Busca.Size = New System.Drawing.Size(398, 20)
         Me.Busca.TabIndex = 0
-        Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.Firebird
+        Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
         Me.Busca.Way_AlturaBrowse = 0.0!
         Me.Busca.Way_ApresentarBrowse = True
         Me.Busca.Way_ApresentarID = True
         Me.Busca.Way_ColDescricao = 1
         Me.Busca.Way_ColId = 0
-        Me.Busca.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.NormalCase
+        Me.Busca.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.Normal
         Me.Busca.Way_LarguraBrowse = 600.0!
         Me.Busca.Way_LarguraID = 64.0!
         Me.Busca.Way_NomeDescricao = "NomeFantasia"
@@ -119,7 +119,7 @@ Partial Class frmCertificados
         Me.Busca.Way_SQLBuscarID = "Select C.Id_Certificado, P.Fantasia as NomeFantasia, C.Emissao from Certificados C" & _
             ", Pessoas P where C.Id_Certificado = #ID and C.Id_Pessoa = P.Id_Pessoa"
         Me.Busca.Way_StringConexao = ""
-        Me.Busca.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.MaiuscLetaInic
+        Me.Busca.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Normal
         Me.Busca.Way_ValorDefault = "0"
         '
         'cmdNovoItem
@@ -465,8 +465,8 @@ Partial Class frmCertificados
         '
         'txtEmissao
         '
-        Me.txtEmissao.DataType = BelneRex.WayText.TipoCampo.NoData
-        Me.txtEmissao.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtEmissao.DataType = BelneRex.WayText.TipoCampo.Data
+        Me.txtEmissao.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtEmissao.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtEmissao.KeyDisabled = False
         Me.txtEmissao.Location = New System.Drawing.Point(89, 105)
@@ -495,8 +495,8 @@ Partial Class frmCertificados
         '
         'txtCodigo
         '
-        Me.txtCodigo.DataType = BelneRex.WayText.TipoCampo.NumInteiro
-        Me.txtCodigo.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtCodigo.DataType = BelneRex.WayText.TipoCampo.Inteiro
+        Me.txtCodigo.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtCodigo.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCodigo.KeyDisabled = False
         Me.txtCodigo.Location = New System.Drawing.Point(89, 83)
@@ -535,8 +535,8 @@ Partial Class frmCertificados
         '
         'txtPedido
         '
-        Me.txtPedido.DataType = BelneRex.WayText.TipoCampo.Normal
-        Me.txtPedido.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtPedido.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtPedido.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtPedido.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtPedido.KeyDisabled = False
         Me.txtPedido.Location = New System.Drawing.Point(307, 128)
@@ -564,8 +564,8 @@ Partial Class frmCertificados
         '
         'txtNotaFiscal
         '
-        Me.txtNotaFiscal.DataType = BelneRex.WayText.TipoCampo.NumInteiro
-        Me.txtNotaFiscal.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtNotaFiscal.DataType = BelneRex.WayText.TipoCampo.Inteiro
+        Me.txtNotaFiscal.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtNotaFiscal.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtNotaFiscal.KeyDisabled = False
         Me.txtNotaFiscal.Location = New System.Drawing.Point(89, 128)
@@ -593,8 +593,8 @@ Partial Class frmCertificados
         '
         'txtObser8
         '
-        Me.txtObser8.DataType = BelneRex.WayText.TipoCampo.Normal
-        Me.txtObser8.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtObser8.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser8.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser8.KeyDisabled = False
         Me.txtObser8.Location = New System.Drawing.Point(235, 486)
@@ -611,8 +611,8 @@ Partial Class frmCertificados
         '
         'txtObser7
         '
-        Me.txtObser7.DataType = BelneRex.WayText.TipoCampo.Normal
-        Me.txtObser7.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtObser7.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser7.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser7.KeyDisabled = False
         Me.txtObser7.Location = New System.Drawing.Point(235, 466)
@@ -629,8 +629,8 @@ Partial Class frmCertificados
         '
         'txtObser6
         '
-        Me.txtObser6.DataType = BelneRex.WayText.TipoCampo.Normal
-        Me.txtObser6.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtObser6.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser6.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser6.KeyDisabled = False
         Me.txtObser6.Location = New System.Drawing.Point(235, 446)
@@ -647,8 +647,8 @@ Partial Class frmCertificados
         '
         'txtObser5
         '
-        Me.txtObser5.DataType = BelneRex.WayText.TipoCampo.Normal
-        Me.txtObser5.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtObser5.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser5.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser5.KeyDisabled = False
         Me.txtObser5.Location = New System.Drawing.Point(235, 426)
@@ -665,8 +665,8 @@ Partial Class frmCertificados
         '
         'txtObser4
         '
-        Me.txtObser4.DataType = BelneRex.WayText.TipoCampo.Normal
-        Me.txtObser4.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtObser4.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser4.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser4.KeyDisabled = False
         Me.txtObser4.Location = New System.Drawing.Point(235, 406)
@@ -683,8 +683,8 @@ Partial Class frmCertificados
         '
         'txtObser3
         '
-        Me.txtObser3.DataType = BelneRex.WayText.TipoCampo.Normal
-        Me.txtObser3.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtObser3.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser3.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser3.KeyDisabled = False
         Me.txtObser3.Location = New System.Drawing.Point(235, 386)
@@ -701,8 +701,8 @@ Partial Class frmCertificados
         '
         'txtObser2
         '
-        Me.txtObser2.DataType = BelneRex.WayText.TipoCampo.Normal
-        Me.txtObser2.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtObser2.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser2.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser2.KeyDisabled = False
         Me.txtObser2.Location = New System.Drawing.Point(235, 366)
@@ -719,8 +719,8 @@ Partial Class frmCertificados
         '
         'txtObser1
         '
-        Me.txtObser1.DataType = BelneRex.WayText.TipoCampo.Normal
-        Me.txtObser1.EnterToTab = BelneRex.WayText.ETab.SimEnter
+        Me.txtObser1.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser1.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser1.KeyDisabled = False
         Me.txtObser1.Location = New System.Drawing.Point(235, 346)
@@ -747,13 +747,13 @@ Partial Class frmCertificados
         Me.txtObservacoes.Size = New System.Drawing.Size(412, 20)
         Me.txtObservacoes.TabIndex = 52
         Me.txtObservacoes.TabStop = False
-        Me.txtObservacoes.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.Firebird
+        Me.txtObservacoes.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
         Me.txtObservacoes.Way_AlturaBrowse = 0.0!
         Me.txtObservacoes.Way_ApresentarBrowse = True
         Me.txtObservacoes.Way_ApresentarID = True
         Me.txtObservacoes.Way_ColDescricao = 1
         Me.txtObservacoes.Way_ColId = 0
-        Me.txtObservacoes.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.NormalCase
+        Me.txtObservacoes.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.Normal
         Me.txtObservacoes.Way_LarguraBrowse = 600.0!
         Me.txtObservacoes.Way_LarguraID = 64.0!
         Me.txtObservacoes.Way_NomeDescricao = "Descricao"
@@ -764,7 +764,7 @@ Partial Class frmCertificados
         Me.txtObservacoes.Way_SQLBuscarID = "Select Id_Observacao, Nome as Descricao, Obser1, Obser2, Obser3, Obser4, Obser5, O" & _
             "bser6, Obser7, Obser8 from Observacoes where Id_Observacao = #ID"
         Me.txtObservacoes.Way_StringConexao = ""
-        Me.txtObservacoes.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.NormalCase
+        Me.txtObservacoes.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Normal
         Me.txtObservacoes.Way_ValorDefault = ""
         '
         'Label7
@@ -787,13 +787,13 @@ Partial Class frmCertificados
         Me.txtCliente.ReaOnly = False
         Me.txtCliente.Size = New System.Drawing.Size(337, 20)
         Me.txtCliente.TabIndex = 32
-        Me.txtCliente.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.Firebird
+        Me.txtCliente.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
         Me.txtCliente.Way_AlturaBrowse = 0.0!
         Me.txtCliente.Way_ApresentarBrowse = True
         Me.txtCliente.Way_ApresentarID = True
         Me.txtCliente.Way_ColDescricao = 1
         Me.txtCliente.Way_ColId = 0
-        Me.txtCliente.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.NormalCase
+        Me.txtCliente.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.Normal
         Me.txtCliente.Way_LarguraBrowse = 600.0!
         Me.txtCliente.Way_LarguraID = 64.0!
         Me.txtCliente.Way_NomeDescricao = "Nome_Fantasia"
@@ -803,7 +803,7 @@ Partial Class frmCertificados
             "sia) like  UPPER('#DESCRICAO%') order by Fantasia"
         Me.txtCliente.Way_SQLBuscarID = "Select Id_Pessoa,  Fantasia as Nome_Fantasia, Nome from Pessoas where Id_Pessoa = #ID"
         Me.txtCliente.Way_StringConexao = ""
-        Me.txtCliente.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.MaiuscLetaInic
+        Me.txtCliente.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Normal
         Me.txtCliente.Way_ValorDefault = "0"
         '
         'Id_Corrida

@@ -288,7 +288,7 @@ Partial Class frmClientes
         Me.Busca.ReaOnly = False
         Me.Busca.Size = New System.Drawing.Size(337, 20)
         Me.Busca.TabIndex = 0
-        Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.ConexaoDeOrigem
+        Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
         Me.Busca.Way_AlturaBrowse = CType(0, Single)
         Me.Busca.Way_ApresentarBrowse = True
         Me.Busca.Way_ApresentarID = True
@@ -304,7 +304,7 @@ Partial Class frmClientes
             "asia) like  upper('#DESCRICAO%') order by Fantasia"
         Me.Busca.Way_SQLBuscarID = "Select Id_Pessoa,  Fantasia as Nome_Fantasia, Nome from Pessoas where Id_Pessoa = #ID"
         Me.Busca.Way_StringConexao = ""
-        Me.Busca.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Todas_Maiusculas
+        Me.Busca.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Upper
         Me.Busca.Way_ValorDefault = "0"
         '
         'Label2
@@ -414,8 +414,8 @@ Partial Class frmClientes
         '
         'txtObservacoes
         '
-        Me.txtObservacoes.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtObservacoes.EnterToTab = BelneRex.WayText.ETab.Sim
+        Me.txtObservacoes.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObservacoes.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObservacoes.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObservacoes.KeyDisabled = False
         Me.txtObservacoes.Location = New System.Drawing.Point(105, 315)
@@ -477,8 +477,8 @@ Partial Class frmClientes
         'txtSite
         '
         Me.txtSite.CharacterCasing = System.Windows.Forms.CharacterCasing.Lower
-        Me.txtSite.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtSite.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtSite.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtSite.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtSite.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtSite.KeyDisabled = False
         Me.txtSite.Location = New System.Drawing.Point(105, 291)
@@ -506,8 +506,8 @@ Partial Class frmClientes
         'txtEmail
         '
         Me.txtEmail.CharacterCasing = System.Windows.Forms.CharacterCasing.Lower
-        Me.txtEmail.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtEmail.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtEmail.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtEmail.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtEmail.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtEmail.KeyDisabled = False
         Me.txtEmail.Location = New System.Drawing.Point(105, 267)
@@ -534,8 +534,8 @@ Partial Class frmClientes
         '
         'txtFax
         '
-        Me.txtFax.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtFax.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtFax.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtFax.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtFax.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtFax.KeyDisabled = False
         Me.txtFax.Location = New System.Drawing.Point(344, 219)
@@ -562,8 +562,8 @@ Partial Class frmClientes
         '
         'txtContato
         '
-        Me.txtContato.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtContato.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtContato.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtContato.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtContato.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtContato.KeyDisabled = False
         Me.txtContato.Location = New System.Drawing.Point(105, 243)
@@ -590,8 +590,8 @@ Partial Class frmClientes
         '
         'txtTelefone
         '
-        Me.txtTelefone.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtTelefone.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtTelefone.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtTelefone.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtTelefone.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtTelefone.KeyDisabled = False
         Me.txtTelefone.Location = New System.Drawing.Point(105, 219)
@@ -618,8 +618,8 @@ Partial Class frmClientes
         '
         'txtEstado
         '
-        Me.txtEstado.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtEstado.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtEstado.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtEstado.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtEstado.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtEstado.KeyDisabled = False
         Me.txtEstado.Location = New System.Drawing.Point(535, 195)
@@ -646,8 +646,8 @@ Partial Class frmClientes
         '
         'txtCidade
         '
-        Me.txtCidade.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtCidade.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtCidade.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtCidade.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtCidade.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCidade.KeyDisabled = False
         Me.txtCidade.Location = New System.Drawing.Point(344, 195)
@@ -674,8 +674,8 @@ Partial Class frmClientes
         '
         'txtBairro
         '
-        Me.txtBairro.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtBairro.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtBairro.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtBairro.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtBairro.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtBairro.KeyDisabled = False
         Me.txtBairro.Location = New System.Drawing.Point(105, 195)
@@ -702,8 +702,8 @@ Partial Class frmClientes
         '
         'txtComplemento
         '
-        Me.txtComplemento.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtComplemento.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtComplemento.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtComplemento.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtComplemento.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtComplemento.KeyDisabled = False
         Me.txtComplemento.Location = New System.Drawing.Point(344, 171)
@@ -730,8 +730,8 @@ Partial Class frmClientes
         '
         'txtNumero
         '
-        Me.txtNumero.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtNumero.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtNumero.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtNumero.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtNumero.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtNumero.KeyDisabled = False
         Me.txtNumero.Location = New System.Drawing.Point(105, 171)
@@ -758,8 +758,8 @@ Partial Class frmClientes
         '
         'txtLogradouro
         '
-        Me.txtLogradouro.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtLogradouro.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtLogradouro.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtLogradouro.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtLogradouro.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtLogradouro.KeyDisabled = False
         Me.txtLogradouro.Location = New System.Drawing.Point(105, 147)
@@ -786,8 +786,8 @@ Partial Class frmClientes
         '
         'txtTipoLog
         '
-        Me.txtTipoLog.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtTipoLog.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtTipoLog.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtTipoLog.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtTipoLog.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtTipoLog.KeyDisabled = False
         Me.txtTipoLog.Location = New System.Drawing.Point(105, 123)
@@ -814,8 +814,8 @@ Partial Class frmClientes
         '
         'txtCep
         '
-        Me.txtCep.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtCep.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtCep.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtCep.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtCep.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCep.KeyDisabled = False
         Me.txtCep.Location = New System.Drawing.Point(105, 99)
@@ -842,8 +842,8 @@ Partial Class frmClientes
         '
         'txtInscricao
         '
-        Me.txtInscricao.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtInscricao.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtInscricao.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtInscricao.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtInscricao.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtInscricao.KeyDisabled = False
         Me.txtInscricao.Location = New System.Drawing.Point(344, 75)
@@ -870,8 +870,8 @@ Partial Class frmClientes
         '
         'txtCNPJ
         '
-        Me.txtCNPJ.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtCNPJ.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtCNPJ.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtCNPJ.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtCNPJ.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCNPJ.KeyDisabled = False
         Me.txtCNPJ.Location = New System.Drawing.Point(105, 75)
@@ -898,8 +898,8 @@ Partial Class frmClientes
         '
         'txtFantasia
         '
-        Me.txtFantasia.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtFantasia.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtFantasia.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtFantasia.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtFantasia.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtFantasia.KeyDisabled = False
         Me.txtFantasia.Location = New System.Drawing.Point(105, 51)
@@ -952,8 +952,8 @@ Partial Class frmClientes
         '
         'txtNome
         '
-        Me.txtNome.DataType = BelneRex.WayText.TipoCampo.Caracter
-        Me.txtNome.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtNome.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtNome.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtNome.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtNome.KeyDisabled = False
         Me.txtNome.Location = New System.Drawing.Point(105, 27)
@@ -981,7 +981,7 @@ Partial Class frmClientes
         'txtCodigo
         '
         Me.txtCodigo.DataType = BelneRex.WayText.TipoCampo.Inteiro
-        Me.txtCodigo.EnterToTab = BelneRex.WayText.ETab.Nao
+        Me.txtCodigo.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtCodigo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCodigo.KeyDisabled = False
         Me.txtCodigo.Location = New System.Drawing.Point(105, 3)

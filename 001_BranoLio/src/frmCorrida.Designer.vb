@@ -107,13 +107,13 @@ Partial Class frmCorrida
         Me.txtFornecedor.ReaOnly = False
         Me.txtFornecedor.Size = New System.Drawing.Size(443, 21)
         Me.txtFornecedor.TabIndex = 0
-        Me.txtFornecedor.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.Firebird
+        Me.txtFornecedor.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
         Me.txtFornecedor.Way_AlturaBrowse = 0.0!
         Me.txtFornecedor.Way_ApresentarBrowse = True
         Me.txtFornecedor.Way_ApresentarID = True
         Me.txtFornecedor.Way_ColDescricao = 1
         Me.txtFornecedor.Way_ColId = 0
-        Me.txtFornecedor.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.Nenhum
+        Me.txtFornecedor.Way_IdCharCasing = DalteTia.GaltaDex.CharCase.Normal
         Me.txtFornecedor.Way_LarguraBrowse = 600.0!
         Me.txtFornecedor.Way_LarguraID = 64.0!
         Me.txtFornecedor.Way_NomeDescricao = "Nome_Fantasia"
@@ -123,7 +123,7 @@ Partial Class frmCorrida
             ") like  upper('#DESCRICAO%')  order by Fantasia"
         Me.txtFornecedor.Way_SQLBuscarID = "Select Id_Pessoa,  Fantasia as Nome_Fantasia, Nome from Pessoas where Id_Pessoa = #ID"
         Me.txtFornecedor.Way_StringConexao = ""
-        Me.txtFornecedor.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Maiusculo
+        Me.txtFornecedor.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Upper
         Me.txtFornecedor.Way_ValorDefault = "0"
         '
         'Label3

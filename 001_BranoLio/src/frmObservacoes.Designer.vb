@@ -105,7 +105,7 @@ Partial Class frmObservacoes
         Me.Busca.ReaOnly = False
         Me.Busca.Size = New System.Drawing.Size(409, 20)
         Me.Busca.TabIndex = 0
-        Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FirebirdSQL
+        Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
         Me.Busca.Way_AlturaBrowse = 0.0!
         Me.Busca.Way_ApresentarBrowse = True
         Me.Busca.Way_ApresentarID = True
@@ -121,7 +121,7 @@ Partial Class frmObservacoes
             " upper('#DESCRICAO%') order by Nome"
         Me.Busca.Way_SQLBuscarID = "Select Id_Observacao, Nome as Descricao from Observacoes where Id_Observacao = #ID"
         Me.Busca.Way_StringConexao = ""
-        Me.Busca.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Maiusculo
+        Me.Busca.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Upper
         Me.Busca.Way_ValorDefault = "0"
         '
         'cmdNovo
@@ -263,7 +263,7 @@ Partial Class frmObservacoes
         Me.Prev.DiretoImpressora = False
         Me.Prev.Location = New System.Drawing.Point(490, 38)
         Me.Prev.Name = "Prev"
-        Me.Prev.Orientacao = WindowsControlLibrary1.WayPreview.TipoOrientacao._Retrato
+        Me.Prev.Orientacao = WindowsControlLibrary1.WayPreview.TipoOrientacao.Retrato
         Me.Prev.Size = New System.Drawing.Size(35, 29)
         Me.Prev.TabIndex = 40
         Me.Prev.Visible = False
@@ -301,8 +301,8 @@ Partial Class frmObservacoes
         '
         'txtNome
         '
-        Me.txtNome.DataType = BelneRex.WayText.TipoCampo.CadeiadeCaracter
-        Me.txtNome.EnterToTab = BelneRex.WayText.ETab.Habilitado
+        Me.txtNome.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtNome.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtNome.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtNome.KeyDisabled = False
         Me.txtNome.Location = New System.Drawing.Point(130, 124)
@@ -329,8 +329,8 @@ Partial Class frmObservacoes
         '
         'txtCodigo
         '
-        Me.txtCodigo.DataType = BelneRex.WayText.TipoCampo.Numeros
-        Me.txtCodigo.EnterToTab = BelneRex.WayText.ETab.Habilitado
+        Me.txtCodigo.DataType = BelneRex.WayText.TipoCampo.Inteiro
+        Me.txtCodigo.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtCodigo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCodigo.KeyDisabled = False
         Me.txtCodigo.Location = New System.Drawing.Point(130, 100)
@@ -357,8 +357,8 @@ Partial Class frmObservacoes
         '
         'txtObser1
         '
-        Me.txtObser1.DataType = BelneRex.WayText.TipoCampo.CadeiadeCaracter
-        Me.txtObser1.EnterToTab = BelneRex.WayText.ETab.Habilitado
+        Me.txtObser1.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser1.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser1.KeyDisabled = False
         Me.txtObser1.Location = New System.Drawing.Point(130, 148)
@@ -385,8 +385,8 @@ Partial Class frmObservacoes
         '
         'txtObser2
         '
-        Me.txtObser2.DataType = BelneRex.WayText.TipoCampo.CadeiadeCaracter
-        Me.txtObser2.EnterToTab = BelneRex.WayText.ETab.Habilitado
+        Me.txtObser2.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser2.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser2.KeyDisabled = False
         Me.txtObser2.Location = New System.Drawing.Point(130, 172)
@@ -403,8 +403,8 @@ Partial Class frmObservacoes
         '
         'txtObser4
         '
-        Me.txtObser4.DataType = BelneRex.WayText.TipoCampo.CadeiadeCaracter
-        Me.txtObser4.EnterToTab = BelneRex.WayText.ETab.Habilitado
+        Me.txtObser4.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser4.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser4.KeyDisabled = False
         Me.txtObser4.Location = New System.Drawing.Point(130, 220)
@@ -421,8 +421,8 @@ Partial Class frmObservacoes
         '
         'txtObser3
         '
-        Me.txtObser3.DataType = BelneRex.WayText.TipoCampo.CadeiadeCaracter
-        Me.txtObser3.EnterToTab = BelneRex.WayText.ETab.Habilitado
+        Me.txtObser3.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser3.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser3.KeyDisabled = False
         Me.txtObser3.Location = New System.Drawing.Point(130, 196)
@@ -439,8 +439,8 @@ Partial Class frmObservacoes
         '
         'txtObser8
         '
-        Me.txtObser8.DataType = BelneRex.WayText.TipoCampo.CadeiadeCaracter
-        Me.txtObser8.EnterToTab = BelneRex.WayText.ETab.Habilitado
+        Me.txtObser8.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser8.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser8.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser8.KeyDisabled = False
         Me.txtObser8.Location = New System.Drawing.Point(130, 316)
@@ -457,8 +457,8 @@ Partial Class frmObservacoes
         '
         'txtObser7
         '
-        Me.txtObser7.DataType = BelneRex.WayText.TipoCampo.CadeiadeCaracter
-        Me.txtObser7.EnterToTab = BelneRex.WayText.ETab.Habilitado
+        Me.txtObser7.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser7.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser7.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser7.KeyDisabled = False
         Me.txtObser7.Location = New System.Drawing.Point(130, 292)
@@ -475,8 +475,8 @@ Partial Class frmObservacoes
         '
         'txtObser6
         '
-        Me.txtObser6.DataType = BelneRex.WayText.TipoCampo.CadeiadeCaracter
-        Me.txtObser6.EnterToTab = BelneRex.WayText.ETab.Habilitado
+        Me.txtObser6.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser6.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser6.KeyDisabled = False
         Me.txtObser6.Location = New System.Drawing.Point(130, 268)
@@ -493,8 +493,8 @@ Partial Class frmObservacoes
         '
         'txtObser5
         '
-        Me.txtObser5.DataType = BelneRex.WayText.TipoCampo.CadeiadeCaracter
-        Me.txtObser5.EnterToTab = BelneRex.WayText.ETab.Habilitado
+        Me.txtObser5.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtObser5.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtObser5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtObser5.KeyDisabled = False
         Me.txtObser5.Location = New System.Drawing.Point(130, 244)

@@ -86,8 +86,8 @@ Partial Class frmProdutos
         '
         'txtNome
         '
-        Me.txtNome.DataType = BelneRex.WayText.TipoCampo.Alfanumerico
-        Me.txtNome.EnterToTab = BelneRex.WayText.ETab.Ambos
+        Me.txtNome.DataType = BelneRex.WayText.TipoCampo.Texto
+        Me.txtNome.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtNome.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtNome.KeyDisabled = False
         Me.txtNome.Location = New System.Drawing.Point(88, 27)
@@ -116,7 +116,7 @@ Partial Class frmProdutos
         'txtCodigo
         '
         Me.txtCodigo.DataType = BelneRex.WayText.TipoCampo.Inteiro
-        Me.txtCodigo.EnterToTab = BelneRex.WayText.ETab.Ambos
+        Me.txtCodigo.EnterToTab = BelneRex.WayText.ETab.Yes
         Me.txtCodigo.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtCodigo.KeyDisabled = False
         Me.txtCodigo.Location = New System.Drawing.Point(88, 3)
@@ -338,7 +338,7 @@ Partial Class frmProdutos
         Me.Busca.ReaOnly = False
         Me.Busca.Size = New System.Drawing.Size(332, 20)
         Me.Busca.TabIndex = 0
-        Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.Firebird
+        Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
         Me.Busca.Way_AlturaBrowse = 0!
         Me.Busca.Way_ApresentarBrowse = True
         Me.Busca.Way_ApresentarID = True
@@ -354,7 +354,7 @@ Partial Class frmProdutos
             "order by Nome"
         Me.Busca.Way_SQLBuscarID = "Select Id_Produto, Nome from Produtos where Id_Produto = #ID"
         Me.Busca.Way_StringConexao = ""
-        Me.Busca.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Maiusculo
+        Me.Busca.Way_TxtCharCasing = DalteTia.GaltaDex.CharCase.Upper
         Me.Busca.Way_ValorDefault = "0"
         '
         'cmdNovo

@@ -145,7 +145,7 @@ Partial Class frmRegistro
         Me.txtChave.BackColor = System.Drawing.Color.White
         Me.txtChave.CharacterCasing = System.Windows.Forms.CharacterCasing.Lower
         Me.txtChave.DataType = BelneRex.WayText.TipoCampo.Texto
-        Me.txtChave.EnterToTab = BelneRex.WayText.ETab.Desativado
+        Me.txtChave.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtChave.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtChave.KeyDisabled = False
         Me.txtChave.Location = New System.Drawing.Point(21, 77)
@@ -174,7 +174,7 @@ Partial Class frmRegistro
         Me.txtEmail.BackColor = System.Drawing.Color.White
         Me.txtEmail.CharacterCasing = System.Windows.Forms.CharacterCasing.Lower
         Me.txtEmail.DataType = BelneRex.WayText.TipoCampo.Texto
-        Me.txtEmail.EnterToTab = BelneRex.WayText.ETab.Desativado
+        Me.txtEmail.EnterToTab = BelneRex.WayText.ETab.No
         Me.txtEmail.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtEmail.KeyDisabled = False
         Me.txtEmail.Location = New System.Drawing.Point(21, 38)

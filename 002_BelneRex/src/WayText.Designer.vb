@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.Windows.Forms
 
-<System.ComponentModel.DesignerGenerated()> _
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class WayText
     Inherits System.Windows.Forms.TextBox
 

@@ -141,3 +141,9 @@ Public Class frmBrowse
 
     End Sub
 End Class
+
+Module ModBrowse
+    ' Shared by GaltaDex and frmBrowse: the picked row's id and the column that holds it.
+    Public Id_Browse As String
+    Public Coluna_ID As Integer
+End Module

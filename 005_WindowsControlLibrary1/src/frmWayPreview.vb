@@ -4,7 +4,7 @@ Public Class frmWayPreview
     ''' only appears after Picture1 is refreshed.
     ''' </summary>
     Dim B1 As Bitmap
-    Dim G1 As Graphics
+    Friend G1 As Graphics
     Dim PaginaAtual As Long
     Dim Copia As Integer
     Dim PaginaInicial As Long
@@ -82,7 +82,7 @@ Public Class frmWayPreview
     ''' Redraws the current page from the records in Tabela into B1. Coordinates are millimetres
     ''' scaled by the zoom, e.g. Coluna 20 at 150% is drawn at 30 mm.
     ''' </summary>
-    Private Sub Apresentar()
+    Friend Sub Apresentar()
 
         Dim Font1 As Font
         Dim StrFormat As New StringFormat

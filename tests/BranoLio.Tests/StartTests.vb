@@ -55,6 +55,76 @@ Public Class StartTests
         Assert.Equal(Banco.Caminho, ModBranoLio.CAMINHOBANCO)
     End Sub
 
+    Private Shared Sub EscreveCfg(ByVal Senha As String)
+        Dim C As New WindowsControlLibrary11.WayCrypt
+        File.WriteAllLines(Cfg, {"localhost", "3050", "SYSDBA", C.Crypt(Senha, "MASTERKEY"), Banco.Caminho}, System.Text.Encoding.Unicode)
+    End Sub
+
+    <Fact>
+    Public Sub StartReadsTheCompanyAndStaysInDemoModeWithoutItsKey()
+        EscreveCfg("masterkey")
+        Banco.Executa("insert into FICHACADASTRAL (NOME, CNPJ, CHAVE) values ('ACOS TESTE LTDA', '11222333000181', '1-2')")
+        Try
+            Ui.Run(Sub()
+                       Assert.False(Inicia())
+                       Assert.Equal("ACOS TESTE LTDA", Programa.Forms.frmMenu.lblNomeEmpresa.Text)
+                       Assert.Equal("11-222-333/0001-81", ModBranoLio.FichaEmpresa.CNPJ)
+                       Assert.True(ModBranoLio.Demonstracao)
+                       Assert.True(Programa.Forms.frmMenu.cmdAtivar.Visible)
+                       Fecha()
+                   End Sub)
+        Finally
+            Banco.Executa("delete from FICHACADASTRAL")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OlderSchemaVersionOpensTheUpdate()
+        EscreveCfg("masterkey")
+        Banco.Executa("update CONFIGURACAO set VersaoBanco = 1")
+        Try
+            Ui.Run(Sub()
+                       Assert.True(Inicia())
+                       Assert.Equal("1", Programa.Forms.frmAtuBanco.txtVersaoAtual.Text)
+                       Assert.Equal("2", Programa.Forms.frmAtuBanco.txtVersaoNova.Text)
+                       Fecha()
+                   End Sub)
+        Finally
+            Banco.Executa("update CONFIGURACAO set VersaoBanco = 2")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordShowsTheFailureAndFallsBackToDemoValues()
+        EscreveCfg("errada")
+        Ui.Run(Sub()
+                   Assert.True(Inicia())
+                   Assert.StartsWith("Falha na conexão com o banco de dados!", Ui.Mensagens(0))
+                   Assert.Equal("DEMONSTRAÇÃO DO SISTEMA", Programa.Forms.frmMenu.lblNomeEmpresa.Text)
+                   Fecha()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BancoDeDadosChangesTheAccessAndRebuildsTheConnection()
+        EscreveCfg("masterkey")
+        Ui.Run(Sub()
+                   Inicia()
+                   Ui.QuandoAbrir("frmConfigDB", Sub(F)
+                                                     Dim D As frmConfigDB = CType(F, frmConfigDB)
+                                                     D.txtBanco.Text = "/tmp/outro.fdb"
+                                                     D.cmdOK.PerformClick()
+                                                 End Sub)
+                   ' The submenu opens when the mouse rests on Configuração e Backup.
+                   Programa.Forms.frmMenu.mnuConfigurar.Visible = True
+                   Programa.Forms.frmMenu.cmdBancoDeDados.PerformClick()
+                   Assert.Equal("/tmp/outro.fdb", Programa.Forms.frmMenu.lblBanco.Text)
+                   Assert.Contains("Database=/tmp/outro.fdb;", ModBranoLio.strConexao)
+                   Fecha()
+               End Sub)
+        Assert.Equal("/tmp/outro.fdb", File.ReadAllLines(Cfg, System.Text.Encoding.Unicode)(4))
+    End Sub
+
     <Fact>
     Public Sub CancelLeavesTagZeroAndWritesNothing()
         Ui.Run(Sub()

@@ -33,6 +33,8 @@ Public Module Ui
         End If
         Fila.Add(Sub()
                      Mensagens.Clear()
+                     Relogio.Stop()
+                     Relogio.Start()
                      Try
                          Passo()
                          Application.DoEvents()

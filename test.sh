@@ -2,7 +2,7 @@
 # Builds everything and runs the xunit tests under Mono inside Xvfb, against a fresh test database
 # made from the schema (setup.sh must have started the services). Prints "N passed, N failed".
 cd "$(dirname "$0")"
-dotnet build BranoLio.slnx -v q -nologo || { echo "0 passed, 1 failed"; exit 1; }
+dotnet build BranoLio.slnx -v q -nologo -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
 export BRANOLIO_TEST_DB=/tmp/branolio-test.fdb
 rm -f "$BRANOLIO_TEST_DB"
 echo "create database 'localhost:$BRANOLIO_TEST_DB' user 'SYSDBA' password 'masterkey' default character set UTF8;" | isql-fb -q
@@ -13,10 +13,9 @@ export MONO_IOMAP=all
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$OUT/xunit.console.exe" "$OUT/BranoLio.Tests.dll" \
     -noappdomain -parallel none "$@" 2>&1 | tee /tmp/branolio-tests.log
 SUMMARY=$(grep -E "Total: [0-9]+" /tmp/branolio-tests.log | tail -1)
-TOTAL=$(echo "$SUMMARY" | sed -E 's/.*Total: ([0-9]+).*/\1/')
-FAILED=$(echo "$SUMMARY" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
-ERRORS=$(echo "$SUMMARY" | sed -E 's/.*Errors: ([0-9]+).*/\1/')
-if [ -z "$SUMMARY" ]; then TOTAL=1; FAILED=1; ERRORS=0; fi
+count() { echo "$SUMMARY" | grep -oE "$1: [0-9]+" | grep -oE "[0-9]+" || echo 0; }
+TOTAL=$(count Total); FAILED=$(count Failed); ERRORS=$(count Errors)
+if [ -z "$SUMMARY" ] || [ "$TOTAL" -eq 0 ]; then TOTAL=1; FAILED=1; ERRORS=0; fi
 FAILED=$((FAILED + ERRORS))
 echo "$((TOTAL - FAILED)) passed, $FAILED failed"
 [ "$FAILED" -eq 0 ]

@@ -1,12 +1,12 @@
 #!/bin/bash
 # Installs what BranoLio needs on Debian and starts its services: the Firebird server (SYSDBA,
-# password masterkey) with the database, CUPS with a default printer named PDF, and the stand-in
-# for the maker's web service. Run as root; running it again only starts what is not running.
+# password masterkey) with the database, CUPS with a default printer named PDF; then builds and starts
+# the stand-in for the maker's web service. Run as root; running it again only starts what is not running.
 set -e
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive
 apt-get update -q >/dev/null
-apt-get install -y -q mono-complete xvfb xauth xdotool imagemagick firebird3.0-server mono-xsp4 \
+apt-get install -y -q mono-complete xvfb xauth xdotool imagemagick firebird3.0-server \
     cups printer-driver-cups-pdf poppler-utils >/dev/null
 
 # Firebird: the password is set in the security database before the server opens it.
@@ -31,4 +31,11 @@ if ! lpstat -p PDF >/dev/null 2>&1; then
     lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
 fi
 lpadmin -d PDF
+
+# The build, and the stand-in for the maker's web service on http://localhost:8081/Service1.asmx.
+dotnet build BranoLio.slnx -v q -nologo -clp:ErrorsOnly
+if ! pgrep -f WelvaBexHost.exe >/dev/null; then
+    nohup mono stubs/WelvaBex/bin/WelvaBexHost.exe > /tmp/welvabex.log 2>&1 &
+    sleep 3
+fi
 echo "Database: localhost:$DB (SYSDBA / masterkey)"

@@ -9,6 +9,8 @@ echo "create database 'localhost:$BRANOLIO_TEST_DB' user 'SYSDBA' password 'mast
 isql-fb -q -user SYSDBA -password masterkey -i 001_BranoLio/db/BranoLio.sql "localhost:$BRANOLIO_TEST_DB"
 OUT=tests/BranoLio.Tests/bin/Debug/net48
 cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$OUT"/
+# The runner is the process, so it takes the program's own settings (the web service's address).
+cp "$OUT/BranoLio.exe.config" "$OUT/xunit.console.exe.config"
 export MONO_IOMAP=all
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$OUT/xunit.console.exe" "$OUT/BranoLio.Tests.dll" \
     -noappdomain -parallel none "$@" 2>&1 | tee /tmp/branolio-tests.log

@@ -81,7 +81,8 @@ Public Module Ui
             ElseIf F.Modal AndAlso AoAbrir.ContainsKey(F.GetType.Name) Then
                 Dim Acao As Action(Of Form) = AoAbrir(F.GetType.Name)
                 AoAbrir.Remove(F.GetType.Name)
-                Acao(F)
+                ' Posted, so that the messages the action raises find this timer free to answer them.
+                F.BeginInvoke(Acao, F)
             End If
         Next
     End Sub

@@ -69,7 +69,7 @@ Public Class frmBackup
             Backup.ConnectionString = strConexao
             ' The target is the file chosen in txtNome. The database itself comes from the
             ' connection string.
-            Backup.BackupFiles.Add(New FbBackupFile(strNomeBanco, -1))
+            Backup.BackupFiles.Add(New FbBackupFile(strNomeBanco))
             Backup.Verbose = True
             Backup.Options = FbBackupFlags.IgnoreLimbo
             AddHandler Backup.ServiceOutput, AddressOf ServiceOutput

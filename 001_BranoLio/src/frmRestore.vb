@@ -48,7 +48,7 @@ Public Class frmRestore
         Try
             Me.Cursor = Cursors.WaitCursor
             fbRestore.ConnectionString = strConexao
-            fbRestore.BackupFiles.Add(New FbBackupFile(Arquivo, -1))
+            fbRestore.BackupFiles.Add(New FbBackupFile(Arquivo))
             ' Verbose is what makes the server send the progress lines raised through
             ' ServiceOutput.
             fbRestore.Verbose = True

@@ -27,7 +27,14 @@ Public Module Servidor
                     Cabecalhos.Add(Nome)
                     Cabecalhos.Add(Contexto.Request.Headers(Nome))
                 Next
-                Dim Resposta As Aplicacao.Resposta = Asp.Processa(Contexto.Request.HttpMethod, Contexto.Request.Url.AbsolutePath.TrimStart("/"c), Contexto.Request.Url.Query.TrimStart("?"c), Cabecalhos.ToArray(), Corpo.ToArray())
+                Dim Resposta As Aplicacao.Resposta
+                Try
+                    Resposta = Asp.Processa(Contexto.Request.HttpMethod, Contexto.Request.Url.AbsolutePath.TrimStart("/"c), Contexto.Request.Url.Query.TrimStart("?"c), Cabecalhos.ToArray(), Corpo.ToArray())
+                Catch ex As AppDomainUnloadedException
+                    ' ASP.NET unloads its domain when the files in bin change: start it again.
+                    Asp = CType(ApplicationHost.CreateApplicationHost(GetType(Aplicacao), "/", Pasta), Aplicacao)
+                    Resposta = Asp.Processa(Contexto.Request.HttpMethod, Contexto.Request.Url.AbsolutePath.TrimStart("/"c), Contexto.Request.Url.Query.TrimStart("?"c), Cabecalhos.ToArray(), Corpo.ToArray())
+                End Try
                 Contexto.Response.StatusCode = Resposta.Status
                 For I As Integer = 0 To Resposta.Cabecalhos.Length - 1 Step 2
                     If String.Equals(Resposta.Cabecalhos(I), "Content-Type", StringComparison.OrdinalIgnoreCase) Then

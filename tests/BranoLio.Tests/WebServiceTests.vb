@@ -15,7 +15,10 @@ Public Class WebServiceTests
         Banco.Executa("update CONFIGURACAO set VersaoBanco = 1")
         Try
             Ui.Run(Sub()
-                       Ui.QuandoAbrir("frmAtuBanco", Sub(F) CType(F, frmAtuBanco).cmdAtualizar.PerformClick())
+                       Ui.QuandoAbrir("frmAtuBanco", Sub(F)
+                                                         CType(F, frmAtuBanco).cmdAtualizar.PerformClick()
+                                                         F.Close()
+                                                     End Sub)
                        Programa.Forms.frmMenu.Show()
                        Assert.Equal({"Fim da atualização!"}, Ui.Mensagens.ToArray())
                        Assert.Equal("2", Programa.Forms.frmAtuBanco.lblVersao.Text)

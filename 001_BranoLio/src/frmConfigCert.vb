@@ -97,7 +97,7 @@ Partial Public Class frmConfigCert
 	''' Copies every field into form-level variables and draws one sample certificate into Prev.
 	''' Coordinates are page positions where x runs from 0.5 to 19.7.
 	''' </summary>
-	Private Sub cmdTeste_Click(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub cmdTeste_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdTeste.Click
 
 		Logotipo = txtLogotipo.Text
 		' CInt rounds to whole units with banker's rounding, so 2.5 becomes 2 and 3.5 becomes 4.
@@ -189,7 +189,7 @@ Partial Public Class frmConfigCert
 		' A name without a backslash is taken as relative and prefixed with AppPath(). A blank
 		' name keeps no logo from being drawn.
 		If Trim(Logotipo) <> "" Then
-			If InStr(Logotipo, "\") = 0 Then
+			If InStr(Logotipo, "\") = 0 And InStr(Logotipo, "/") = 0 Then
 				Logotipo = AppPath() & Logotipo
 			End If
 		End If
@@ -587,5 +587,250 @@ Partial Public Class frmConfigCert
 
 		Contlin = Contlin + 0.4
 	End Sub
+
+    ''' <summary>
+    ''' The ConfigCert column of each control, as frmCertificados_Load reads them. Check boxes and
+    ''' the line-style groups keep their column's value in their Tag.
+    ''' </summary>
+    Private Function Campos() As Dictionary(Of String, Control)
+        Return New Dictionary(Of String, Control) From {
+            {"Logotipo", txtLogotipo},
+            {"LogoTopo", txtLogoTopo},
+            {"LogoEsq", txtLogoEsq},
+            {"LogoLarg", txtLogoLarg},
+            {"LogoAlt", txtLogoAlt},
+            {"Endereco1", txtEndereco1},
+            {"Endereco2", txtEndereco2},
+            {"Endereco3", txtEndereco3},
+            {"Endereco4", txtEndereco4},
+            {"QuadroEsq", txtQuadroEsq},
+            {"QuadroCent", chkQuadroCent},
+            {"QuadroEspLinhas", pnQuadroEspLinhas},
+            {"ItensNumSeq", txtItensNumSeq},
+            {"ItensQtde", txtItensQtde},
+            {"ItensDescricao", txtItensDescricao},
+            {"ItensPadraoDim", txtItensPadraoDim},
+            {"ItensEspecificacao", txtItensEspecificacao},
+            {"ItensCorrida", txtItensCorrida},
+            {"ItensEspLinhas", pnItensEspLinhas},
+            {"An1", txtAn1},
+            {"An2", txtAn2},
+            {"An3", txtAn3},
+            {"An4", txtAn4},
+            {"An5", txtAn5},
+            {"An6", txtAn6},
+            {"An7", txtAn7},
+            {"An8", txtAn8},
+            {"An9", txtAn9},
+            {"An10", txtAn10},
+            {"An11", txtAn11},
+            {"An12", txtAn12},
+            {"An13", txtAn13},
+            {"AnEspLinhas", pnAnEspLinhas},
+            {"LEsc1", txtLEsc1},
+            {"LEsc2", txtLEsc2},
+            {"LRes1", txtLRes1},
+            {"LRes2", txtLRes2},
+            {"Along1", txtAlong1},
+            {"Along2", txtAlong2},
+            {"Estric1", txtEstric1},
+            {"Estric2", txtEstric2},
+            {"Dureza1", txtDureza1},
+            {"Dureza2", txtDureza2},
+            {"Trat1", txtTrat1},
+            {"Trat2", txtTrat2},
+            {"MatPar1", txtMatPar1},
+            {"MatPar2", txtMatPar2},
+            {"PMEspLinhas", pnPMEspLinhas},
+            {"ImpCPA1", txtImpCPA1},
+            {"ImpCPA2", txtImpCPA2},
+            {"ImpCPB1", txtImpCPB1},
+            {"ImpCPB2", txtImpCPB2},
+            {"ImpCPC1", txtImpCPC1},
+            {"ImpCPC2", txtImpCPC2},
+            {"ImpMedia1", txtImpMed1},
+            {"ImpMedia2", txtImpMed2},
+            {"ImpDim1", txtImpDim1},
+            {"ImpDim2", txtImpDim2},
+            {"ImpCharpy", txtImpCharpy},
+            {"ImpTipo", txtImpTipo},
+            {"ImpTemp", txtImpTemp},
+            {"ImpObser", txtImpObser},
+            {"ImpEspLinhas", pnImpEspLinhas},
+            {"RodTexto", txtRodTexto},
+            {"RodTamLinha", txtRodTamLinha},
+            {"Reticulas", chkReticulas}}
+    End Function
+
+    Private Sub frmConfigCert_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Dim Cn As FirebirdSql.Data.FirebirdClient.FbConnection
+        Dim Dr As FirebirdSql.Data.FirebirdClient.FbDataReader
+        Dim Secao As Integer
+        ' Without a ConfigCert row the form shows the initial values.
+        For Secao = 1 To Tab1.TabPages.Count
+            ValoresIniciais(Secao)
+        Next
+        If Ler_Registro("Select * from ConfigCert", Cn, Dr) Then
+            For Each Campo As KeyValuePair(Of String, Control) In Campos()
+                Mostra(Campo.Value, Dr(Campo.Key).ToString)
+            Next
+        End If
+        If Dr IsNot Nothing Then Dr.Close()
+        If Cn IsNot Nothing Then Cn.Close()
+    End Sub
+
+    Private Sub Mostra(ByVal Controle As Control, ByVal Valor As String)
+        If TypeOf Controle Is CheckBox Then
+            CType(Controle, CheckBox).Checked = (Valor = "1")
+            Controle.Tag = IIf(Valor = "1", "1", "0")
+        ElseIf TypeOf Controle Is GroupBox Then
+            For Each Opcao As Control In Controle.Controls
+                If CStr(Opcao.Tag) = Valor Then CType(Opcao, RadioButton).Checked = True
+            Next
+        Else
+            Controle.Text = Valor
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes every control back to the ConfigCert row, inserting it when there is none.
+    ''' </summary>
+    Private Sub cmdGravar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdGravar.Click
+        Dim Cn As New FirebirdSql.Data.FirebirdClient.FbConnection(strConexao)
+        Dim Cmd As FirebirdSql.Data.FirebirdClient.FbCommand
+        Dim Colunas As New List(Of String)
+        Try
+            Cn.Open()
+            Cmd = Cn.CreateCommand
+            Cmd.Transaction = Cn.BeginTransaction
+            Cmd.CommandText = "Select count(*) from ConfigCert"
+            If CInt(Cmd.ExecuteScalar()) = 0 Then
+                Cmd.CommandText = "Insert into ConfigCert ("
+            Else
+                Cmd.CommandText = "Update ConfigCert set "
+            End If
+            For Each Campo As KeyValuePair(Of String, Control) In Campos()
+                Colunas.Add(Campo.Key)
+                If TypeOf Campo.Value Is TextBox Then
+                    Cmd.Parameters.AddWithValue("@" & Campo.Key, Campo.Value.Text)
+                Else
+                    Cmd.Parameters.AddWithValue("@" & Campo.Key, CStr(Campo.Value.Tag))
+                End If
+            Next
+            If Cmd.CommandText.StartsWith("Insert") Then
+                Cmd.CommandText &= String.Join(", ", Colunas) & ") values (@" & String.Join(", @", Colunas) & ")"
+            Else
+                Cmd.CommandText &= String.Join(", ", Colunas.Select(Function(Coluna) Coluna & " = @" & Coluna))
+            End If
+            Cmd.ExecuteNonQuery()
+            Cmd.Transaction.Commit()
+            MsgBox("Configuração gravada!")
+        Catch ex As Exception
+            MsgBox("Falha na gravação!" & vbCrLf & ex.Message)
+        Finally
+            Cn.Close()
+        End Try
+    End Sub
+
+    Private Sub cmdBuscaLogo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdBuscaLogo.Click
+        Dim Dialogo As New OpenFileDialog
+        Dialogo.Filter = "Imagens|*.bmp;*.jpg;*.jpeg;*.gif;*.png|Todos os arquivos|*.*"
+        If Dialogo.ShowDialog() = DialogResult.OK Then txtLogotipo.Text = Dialogo.FileName
+    End Sub
+
+    ''' <summary>
+    ''' A line style sets its group's Tag to the thickness that cmdTeste_Click and frmCertificados pass
+    ''' to the preview: "" no lines, "0" thin, "1" thick.
+    ''' </summary>
+    Private Sub Linhas_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _
+        optQuadroSemLinhas.CheckedChanged, optQuadroFinas.CheckedChanged, optQuadroGrossas.CheckedChanged, _
+        optItensSemLinhas.CheckedChanged, optItensFinas.CheckedChanged, optItensGrossas.CheckedChanged, _
+        optAnSemLinhas.CheckedChanged, optAnFinas.CheckedChanged, optAnGrossas.CheckedChanged, _
+        optPMSemLinhas.CheckedChanged, optPMFinas.CheckedChanged, optPMGrossas.CheckedChanged, _
+        optImpSemLinhas.CheckedChanged, optImpFinas.CheckedChanged, optImpGrossas.CheckedChanged
+        If sender.Checked Then sender.Parent.Tag = sender.Tag
+    End Sub
+
+    Private Sub chkQuadroCent_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkQuadroCent.CheckedChanged, chkReticulas.CheckedChanged
+        sender.Tag = IIf(sender.Checked, "1", "0")
+    End Sub
+
+    Private Sub cmdIniciais_Click(ByVal sender As Object, ByVal e As EventArgs) Handles _
+        cmdCabIniciais.Click, cmdItensIniciais.Click, cmdAnIniciais.Click, cmdPMIniciais.Click, cmdImpIniciais.Click, cmdRodIniciais.Click
+        ' Each button sits on the tab page of its section.
+        ValoresIniciais(Tab1.TabPages.IndexOf(sender.Parent) + 1)
+    End Sub
+
+    ''' <summary>
+    ''' The initial captions and values of one section, in the order of the tabs: 1 header, 2 items,
+    ''' 3 chemical analysis, 4 mechanical properties, 5 impact, 6 footer.
+    ''' </summary>
+    Private Sub ValoresIniciais(ByVal Secao As Integer)
+        Select Case Secao
+            Case 1
+                Mostra(txtLogotipo, "")
+                Mostra(txtLogoTopo, "1")
+                Mostra(txtLogoEsq, "1")
+                Mostra(txtLogoLarg, "4")
+                Mostra(txtLogoAlt, "2")
+                Mostra(txtQuadroEsq, "5")
+                Mostra(chkQuadroCent, "1")
+                Mostra(pnQuadroEspLinhas, "0")
+                Mostra(txtEndereco1, FichaEmpresa.Endereco & ", " & FichaEmpresa.Numero & " " & FichaEmpresa.Complemento)
+                Mostra(txtEndereco2, "Cep: " & FichaEmpresa.Cep & " - " & FichaEmpresa.Bairro & " - " & FichaEmpresa.Cidade & " - " & FichaEmpresa.Estado)
+                Mostra(txtEndereco3, "Telefone: " & FichaEmpresa.DDD & " " & FichaEmpresa.Telefone)
+                Mostra(txtEndereco4, "EMail: " & FichaEmpresa.EMail & "  Site: " & FichaEmpresa.Site)
+            Case 2
+                Mostra(txtItensNumSeq, "Item")
+                Mostra(txtItensQtde, "Quant.")
+                Mostra(txtItensDescricao, "Descrição")
+                Mostra(txtItensPadraoDim, "Padrão dimensional")
+                Mostra(txtItensEspecificacao, "Especificação")
+                Mostra(txtItensCorrida, "Corrida")
+                Mostra(pnItensEspLinhas, "0")
+            Case 3
+                Dim Elementos() As String = {"C%", "Si%", "Mn%", "P%", "S%", "Cr%", "Ni%", "Mo%", "Cu%", "Al%", "V%", "Nb%", "Ti%"}
+                For I As Integer = 1 To 13
+                    Mostra(GroupBox5.Controls("txtAn" & I), Elementos(I - 1))
+                Next
+                Mostra(pnAnEspLinhas, "0")
+            Case 4
+                Mostra(txtLEsc1, "Lim. Escoamento")
+                Mostra(txtLEsc2, "(MPa)")
+                Mostra(txtLRes1, "Lim. Resistência")
+                Mostra(txtLRes2, "(MPa)")
+                Mostra(txtAlong1, "Alongamento")
+                Mostra(txtAlong2, "(%)")
+                Mostra(txtEstric1, "Estricção")
+                Mostra(txtEstric2, "(%)")
+                Mostra(txtDureza1, "Dureza")
+                Mostra(txtDureza2, "(HB)")
+                Mostra(txtTrat1, "Tratamento")
+                Mostra(txtTrat2, "térmico")
+                Mostra(txtMatPar1, "Material de")
+                Mostra(txtMatPar2, "partida")
+                Mostra(pnPMEspLinhas, "0")
+            Case 5
+                Mostra(txtImpCPA1, "CP A")
+                Mostra(txtImpCPA2, "(J)")
+                Mostra(txtImpCPB1, "CP B")
+                Mostra(txtImpCPB2, "(J)")
+                Mostra(txtImpCPC1, "CP C")
+                Mostra(txtImpCPC2, "(J)")
+                Mostra(txtImpMed1, "Média")
+                Mostra(txtImpMed2, "(J)")
+                Mostra(txtImpDim1, "Dimensão")
+                Mostra(txtImpDim2, "(mm)")
+                Mostra(txtImpCharpy, "Charpy")
+                Mostra(txtImpTipo, "Tipo")
+                Mostra(txtImpTemp, "Temp.")
+                Mostra(txtImpObser, "")
+                Mostra(pnImpEspLinhas, "0")
+            Case 6
+                Mostra(txtRodTexto, "Controle de Qualidade")
+                Mostra(txtRodTamLinha, "6")
+                Mostra(chkReticulas, "0")
+        End Select
+    End Sub
 
 End Class

@@ -122,7 +122,8 @@ Public Class Field
             Return Dono.Atual(Nome)
         End Get
         Set(ByVal Valor As Object)
-            If Valor Is Nothing Then Valor = DBNull.Value
+            ' Nothing reaches ADO as an empty string.
+            If Valor Is Nothing Then Valor = IIf(Dono.Tabela.Columns(Nome).DataType Is GetType(String), "", DBNull.Value)
             Dono.Atual(Nome) = Valor
         End Set
     End Property

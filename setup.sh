@@ -1,7 +1,7 @@
 #!/bin/bash
 # Installs what BranoLio needs on Debian and starts its services: the Firebird server (SYSDBA,
 # password masterkey) with the database, CUPS with a default printer named PDF; then builds and starts
-# the stand-in for the maker's web service. Run as root; running it again only starts what is not running.
+# the stand-in for the maker's web service. Run as root; running it again restarts Firebird and starts what is not running.
 set -e
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive
@@ -9,13 +9,14 @@ apt-get update -q >/dev/null
 apt-get install -y -q mono-complete xvfb xauth xdotool imagemagick firebird3.0-server \
     cups printer-driver-cups-pdf poppler-utils >/dev/null
 
-# Firebird: the password is set in the security database before the server opens it.
-if ! pgrep -x firebird >/dev/null; then
-    echo "create or alter user SYSDBA password 'masterkey';" | \
-        isql-fb -q -user SYSDBA /var/lib/firebird/3.0/system/security3.fdb
-    /usr/sbin/fbguard -daemon -forever
-    sleep 2
-fi
+# Firebird: the password is set in the security database while no server holds it open.
+pkill -x fbguard || true
+pkill -x firebird || true
+sleep 1
+echo "create or alter user SYSDBA password 'masterkey';" | \
+    isql-fb -q -user SYSDBA /var/lib/firebird/3.0/system/security3.fdb
+/usr/sbin/fbguard -daemon -forever
+sleep 2
 DB=${BRANOLIO_DB:-/var/lib/firebird/3.0/data/branolio.fdb}
 if [ ! -f "$DB" ]; then
     echo "create database 'localhost:$DB' user 'SYSDBA' password 'masterkey' default character set UTF8;" | isql-fb -q

@@ -133,7 +133,9 @@ Public Class GaltaDex
         End Set
     End Property
 
-    Public Overrides Sub Refresh()
+    ' Shadows: Mono's own repaints call Control.Refresh (on Enabled changes, for one), and those
+    ' must not run the lookup; the forms' calls to Refresh still do.
+    Public Shadows Sub Refresh()
         RaiseEvent AntesDeBuscarID(Cancel)
         If Cancel = True Then Exit Sub
         Buscar_ID(False)

@@ -18,6 +18,11 @@ Public Module Ui
     ' What to do with the next modal form of each type, once it is shown.
     Private ReadOnly AoAbrir As New Dictionary(Of String, Action(Of Form))
 
+    ''' <summary>Clicks a button of the form by its name, also one the form keeps Private.</summary>
+    Public Sub Clica(ByVal Forma As Control, ByVal Nome As String)
+        CType(Forma.Controls.Find(Nome, True)(0), Button).PerformClick()
+    End Sub
+
     Public Sub QuandoAbrir(ByVal NomeForm As String, ByVal Acao As Action(Of Form))
         AoAbrir(NomeForm) = Acao
     End Sub

@@ -37,13 +37,21 @@ Module ModWayPreview
     End Sub
 
     Private Sub ImprimePagina(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        ' The page is drawn at 200 dpi into a picture that fills the sheet: Mono's printing surface
+        ' does not place text by the printer's resolution, a picture it places exactly.
         Dim Pagina As New frmWayPreview
+        Dim Imagem As New Bitmap(CInt(e.PageBounds.Width * 2), CInt(e.PageBounds.Height * 2))
+        Imagem.SetResolution(200, 200)
         PaginaImpressa = PaginaImpressa + 1
-        Pagina.G1 = e.Graphics
+        Pagina.G1 = Graphics.FromImage(Imagem)
         Pagina.txtZoom.Text = "100"
         Pagina.lblPagina.Text = PaginaImpressa.ToString
         Pagina.Apresentar()
+        e.Graphics.PageUnit = GraphicsUnit.Display
+        e.Graphics.DrawImage(Imagem, e.PageBounds)
+        Pagina.G1.Dispose()
         Pagina.Dispose()
+        Imagem.Dispose()
         e.HasMorePages = PaginaImpressa < Tot_Paginas
     End Sub
 

@@ -194,6 +194,12 @@ Public Class frmWayPreview
 
                     BrushColor = New SolidBrush(Color.FromName(Cor))
 
+                    ' Text is placed in pixels: Mono's libgdiplus ignores the millimetre page unit for
+                    ' a string's position, while shapes keep it.
+                    G1.PageUnit = GraphicsUnit.Pixel
+                    X = X * G1.DpiX / 25.4
+                    Y = Y * G1.DpiY / 25.4
+
                     'Alinhamento
                     If Tabela.fields("Alinhamento").value = "D" Then
                         G1.DrawString(Tabela.fields("Texto").value, Font1, BrushColor, X, Y, StrFormatR)
@@ -202,6 +208,7 @@ Public Class frmWayPreview
                     Else
                         G1.DrawString(Tabela.fields("Texto").value, Font1, BrushColor, X, Y)
                     End If
+                    G1.PageUnit = GraphicsUnit.Millimeter
 
                 End If
 

@@ -53,8 +53,9 @@ Public Class PreviewTests
                End Sub)
     End Sub
 
-    ''' <summary>Waits for the PDF printer's next file and returns the text of each page.</summary>
-    Friend Shared Function PaginasImpressas(ByVal Imprimir As Action) As List(Of String)
+    ''' <summary>Waits for the PDF printer's next file; returns, per printed page, how many of its
+    ''' points are dark (in a 50 dpi grey rendering).</summary>
+    Friend Shared Function PaginasImpressas(ByVal Imprimir As Action) As List(Of Integer)
         Dim Pasta As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Directory.CreateDirectory(Pasta)
         For Each Arquivo As String In Directory.GetFiles(Pasta)
@@ -72,24 +73,45 @@ Public Class PreviewTests
             Thread.Sleep(500)
         Next
         Assert.NotNull(Pdf)
-        Dim P As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & Pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim Texto As String = P.StandardOutput.ReadToEnd()
-        P.WaitForExit()
-        Return Texto.Split(ChrW(12)).Where(Function(Pagina) Pagina.Trim <> "").ToList()
+        Process.Start("pdftoppm", "-r 50 -gray """ & Pdf & """ """ & Path.Combine(Pasta, "pagina") & """").WaitForExit()
+        Dim Escuros As New List(Of Integer)
+        For Each Imagem As String In Directory.GetFiles(Pasta, "pagina*.pgm").OrderBy(Function(N) N)
+            Dim Bytes() As Byte = File.ReadAllBytes(Imagem)
+            ' Binary PGM: three header lines (P5, size, maximum), then one byte per point.
+            Dim Inicio As Integer = 0
+            For Linha As Integer = 1 To 3
+                Inicio = Array.IndexOf(Bytes, CByte(10), Inicio) + 1
+            Next
+            Escuros.Add(Bytes.Skip(Inicio).Count(Function(B) B < 200))
+        Next
+        Return Escuros
+    End Function
+
+    ''' <summary>The texts of one page of the report, read as the preview reads them.</summary>
+    Friend Shared Function TextosDaPagina(ByVal Pagina As Integer) As String
+        Dim Tabela As Object = WindowsControlLibrary1.ModWayPreview.Tabela
+        Dim Textos As New List(Of String)
+        Tabela.Filter = "Pagina = " & Pagina
+        While Not Tabela.EOF
+            Textos.Add(Tabela.Fields("Texto").Value.ToString)
+            Tabela.MoveNext()
+        End While
+        Return String.Join("|", Textos)
     End Function
 
     <Fact>
     Public Sub DirectPrintingPrintsEveryPageOnItsOwnSheet()
-        Dim Paginas As List(Of String) = Nothing
+        Dim Paginas As List(Of Integer) = Nothing
         Ui.Run(Sub()
                    Dim Prev = Relatorio()
                    Prev.DiretoImpressora = True
                    Paginas = PaginasImpressas(Sub() Prev.Apresenta(0))
                    Prev.DiretoImpressora = False
+                   Assert.Contains("PRIMEIRA PAGINA", TextosDaPagina(1))
+                   Assert.DoesNotContain("SEGUNDA", TextosDaPagina(1))
+                   Assert.Contains("SEGUNDA PAGINA", TextosDaPagina(2))
                End Sub)
         Assert.Equal(2, Paginas.Count)
-        Assert.Contains("PRIMEIRA PAGINA", Paginas(0))
-        Assert.DoesNotContain("SEGUNDA", Paginas(0))
-        Assert.Contains("SEGUNDA PAGINA", Paginas(1))
+        Assert.All(Paginas, Sub(Escuros) Assert.True(Escuros > 0))
     End Sub
 End Class

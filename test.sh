@@ -1,5 +1,5 @@
 #!/bin/bash
-# Builds everything and runs the xunit tests under Mono inside Xvfb, against a fresh test database
+# Builds everything and runs the xunit tests under Mono in an Xvfb of its own, against a fresh test database
 # made from the schema (setup.sh must have started the services). Prints "N passed, N failed".
 cd "$(dirname "$0")"
 dotnet build BranoLio.slnx -v q -nologo -clp:ErrorsOnly || { echo "0 passed, 1 failed"; exit 1; }
@@ -12,8 +12,15 @@ cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$OUT"/
 # The runner is the process, so it takes the program's own settings (the web service's address).
 cp "$OUT/BranoLio.exe.config" "$OUT/xunit.console.exe.config"
 export MONO_IOMAP=all
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$OUT/xunit.console.exe" "$OUT/BranoLio.Tests.dll" \
+# An X server of its own for the windows, on the first free display from :90.
+N=90
+while [ -e /tmp/.X$N-lock ] || [ -e /tmp/.X11-unix/X$N ]; do N=$((N + 1)); done
+Xvfb :$N -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 &
+XVFB=$!
+for i in $(seq 1 50); do [ -e /tmp/.X11-unix/X$N ] && break; sleep 0.2; done
+DISPLAY=:$N mono "$OUT/xunit.console.exe" "$OUT/BranoLio.Tests.dll" \
     -noappdomain -parallel none "$@" 2>&1 | tee /tmp/branolio-tests.log
+kill $XVFB
 SUMMARY=$(grep -E "Total: [0-9]+" /tmp/branolio-tests.log | tail -1)
 count() { echo "$SUMMARY" | grep -oE "$1: [0-9]+" | grep -oE "[0-9]+" || echo 0; }
 TOTAL=$(count Total); FAILED=$(count Failed); ERRORS=$(count Errors)

@@ -114,13 +114,7 @@ Public Class ClientesTests
                    F.Busca.Controls.Find("cmdBrowse", True)(0).GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Busca.Controls.Find("cmdBrowse", True)(0), {EventArgs.Empty})
                    Assert.True(Linhas >= 3)
                    Assert.Equal("EMPRESA 3", F.txtNome.Text)
-                   Dim Paginas As String = Nothing
-                   Ui.QuandoAbrir("frmWayPreview", Sub(P)
-                                                       Paginas = PreviewTests.Controle(P, "lblTotPaginas").Text
-                                                       P.Close()
-                                                   End Sub)
-                   F.cmdListagem.PerformClick()
-                   Assert.Equal("1", Paginas)
+                   Assert.Equal("1", PreviewTests.PaginasMostradas(Sub() F.cmdListagem.PerformClick()))
                    Assert.Empty(Ui.Mensagens)
                    F.Close()
                    Programa.Forms.frmClientes = Nothing

@@ -94,13 +94,7 @@ Public Class ConfigCertTests
                    Assert.Equal("", F.pnAnEspLinhas.Tag)
                    F.optAnFinas.Checked = True
                    Assert.Equal("0", F.pnAnEspLinhas.Tag)
-                   Dim Paginas As String = Nothing
-                   Ui.QuandoAbrir("frmWayPreview", Sub(P)
-                                                       Paginas = PreviewTests.Controle(P, "lblTotPaginas").Text
-                                                       P.Close()
-                                                   End Sub)
-                   F.cmdTeste.PerformClick()
-                   Assert.Equal("1", Paginas)
+                   Assert.Equal("1", PreviewTests.PaginasMostradas(Sub() F.cmdTeste.PerformClick()))
                    Assert.Empty(Ui.Mensagens)
                    F.Close()
                End Sub)

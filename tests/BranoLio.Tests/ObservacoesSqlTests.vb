@@ -21,13 +21,7 @@ Public Class ObservacoesSqlTests
                    F.Busca.ID = "1"
                    F.Busca.Refresh()
                    Assert.Equal("Material laminado a quente", F.txtObser1.Text)
-                   Dim Paginas As String = Nothing
-                   Ui.QuandoAbrir("frmWayPreview", Sub(P)
-                                                       Paginas = PreviewTests.Controle(P, "lblTotPaginas").Text
-                                                       P.Close()
-                                                   End Sub)
-                   F.cmdListagem.PerformClick()
-                   Assert.Equal("1", Paginas)
+                   Assert.Equal("1", PreviewTests.PaginasMostradas(Sub() F.cmdListagem.PerformClick()))
                    Assert.Empty(Ui.Mensagens)
                    F.Close()
                    Programa.Forms.frmObservacoes = Nothing

@@ -24,6 +24,17 @@ Public Class PreviewTests
         Return Nothing
     End Function
 
+    ''' <summary>Runs what opens the preview modally and returns the page count it shows.</summary>
+    Friend Shared Function PaginasMostradas(ByVal Abrir As Action) As String
+        Dim Paginas As String = Nothing
+        Ui.QuandoAbrir("frmWayPreview", Sub(P)
+                                            Paginas = Controle(P, "lblTotPaginas").Text
+                                            P.Close()
+                                        End Sub)
+        Abrir()
+        Return Paginas
+    End Function
+
     Friend Shared Function Controle(ByVal F As Form, ByVal Nome As String) As Control
         Return F.Controls.Find(Nome, True)(0)
     End Function

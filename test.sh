@@ -8,7 +8,7 @@ rm -f "$BRANOLIO_TEST_DB"
 echo "create database 'localhost:$BRANOLIO_TEST_DB' user 'SYSDBA' password 'masterkey' default character set UTF8;" | isql-fb -q
 isql-fb -q -user SYSDBA -password masterkey -i 001_BranoLio/db/BranoLio.sql "localhost:$BRANOLIO_TEST_DB"
 OUT=tests/BranoLio.Tests/bin/Debug/net48
-cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$OUT"/
+cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/* "$OUT"/
 # The runner is the process, so it takes the program's own settings (the web service's address).
 cp "$OUT/BranoLio.exe.config" "$OUT/xunit.console.exe.config"
 export MONO_IOMAP=all

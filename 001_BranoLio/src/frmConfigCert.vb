@@ -699,16 +699,13 @@ Partial Public Class frmConfigCert
         Dim Cn As New FirebirdSql.Data.FirebirdClient.FbConnection(strConexao)
         Dim Cmd As FirebirdSql.Data.FirebirdClient.FbCommand
         Dim Colunas As New List(Of String)
+        Dim Novo As Boolean
         Try
             Cn.Open()
             Cmd = Cn.CreateCommand
             Cmd.Transaction = Cn.BeginTransaction
             Cmd.CommandText = "Select count(*) from ConfigCert"
-            If CInt(Cmd.ExecuteScalar()) = 0 Then
-                Cmd.CommandText = "Insert into ConfigCert ("
-            Else
-                Cmd.CommandText = "Update ConfigCert set "
-            End If
+            Novo = (CInt(Cmd.ExecuteScalar()) = 0)
             For Each Campo As KeyValuePair(Of String, Control) In Campos()
                 Colunas.Add(Campo.Key)
                 If TypeOf Campo.Value Is TextBox Then
@@ -717,10 +714,10 @@ Partial Public Class frmConfigCert
                     Cmd.Parameters.AddWithValue("@" & Campo.Key, CStr(Campo.Value.Tag))
                 End If
             Next
-            If Cmd.CommandText.StartsWith("Insert") Then
-                Cmd.CommandText &= String.Join(", ", Colunas) & ") values (@" & String.Join(", @", Colunas) & ")"
+            If Novo Then
+                Cmd.CommandText = "Insert into ConfigCert (" & String.Join(", ", Colunas) & ") values (@" & String.Join(", @", Colunas) & ")"
             Else
-                Cmd.CommandText &= String.Join(", ", Colunas.Select(Function(Coluna) Coluna & " = @" & Coluna))
+                Cmd.CommandText = "Update ConfigCert set " & String.Join(", ", Colunas.Select(Function(Coluna) Coluna & " = @" & Coluna))
             End If
             Cmd.ExecuteNonQuery()
             Cmd.Transaction.Commit()

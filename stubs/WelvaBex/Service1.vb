@@ -18,25 +18,21 @@ Public Class Service1
     Public Function BuscaAtuBanco(ByVal Sistema As String, ByVal VersaoInicial As Integer, ByVal VersaoFinal As Integer, ByRef Mensagem As String) As DataSet
         Dim Dados As New DataSet
         Dados.ReadXml(System.Web.Hosting.HostingEnvironment.MapPath("~/AtuBanco.xml"))
-        Dim Todos As DataTable = Dados.Tables("Atualizacao")
-        Dim Resposta As New DataSet("AtuBanco")
-        Dim Tabela As DataTable = Resposta.Tables.Add("Atualizacao")
+        Dim Linhas() As DataRow = Dados.Tables("Atualizacao").Select("Sistema = '" & Replace(Sistema, "'", "''") & "'")
+        Dim Tabela As New DataTable("Atualizacao")
         Tabela.Columns.Add("Versao", GetType(Integer))
         Tabela.Columns.Add("Sequencia", GetType(Integer))
         Tabela.Columns.Add("Comando", GetType(String))
         Mensagem = ""
-        If Todos.Select("Sistema = '" & Replace(Sistema, "'", "''") & "'").Length = 0 Then
-            Mensagem = "Sistema desconhecido: " & Sistema
-            Return Resposta
-        End If
-        For Each Linha As DataRow In Todos.Select("Sistema = '" & Replace(Sistema, "'", "''") & "'")
+        If Linhas.Length = 0 Then Mensagem = "Sistema desconhecido: " & Sistema
+        For Each Linha As DataRow In Linhas
             If CInt(Linha("Versao")) > VersaoInicial AndAlso CInt(Linha("Versao")) <= VersaoFinal Then
                 Tabela.Rows.Add(CInt(Linha("Versao")), CInt(Linha("Sequencia")), CStr(Linha("Comando")))
             End If
         Next
         Tabela.DefaultView.Sort = "Versao, Sequencia"
-        Resposta.Tables.Remove(Tabela)
-        Resposta.Tables.Add(Tabela.DefaultView.ToTable("Atualizacao"))
+        Dim Resposta As New DataSet("AtuBanco")
+        Resposta.Tables.Add(Tabela.DefaultView.ToTable())
         Return Resposta
     End Function
 

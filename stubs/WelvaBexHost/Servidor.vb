@@ -8,15 +8,14 @@ Imports System.Web.Hosting
 
 Public Module Servidor
 
-    Public Sub Main(ByVal Args() As String)
-        Dim Pasta As String = AppDomain.CurrentDomain.BaseDirectory
-        Pasta = IO.Path.GetDirectoryName(Pasta.TrimEnd("/"c))
-        Dim Porta As String = If(Args.Length > 0, Args(0), "8081")
+    Public Sub Main()
+        ' The site is the folder above bin.
+        Dim Pasta As String = IO.Path.GetDirectoryName(AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c))
         Dim Asp As Aplicacao = CType(ApplicationHost.CreateApplicationHost(GetType(Aplicacao), "/", Pasta), Aplicacao)
         Dim Ouvinte As New HttpListener
-        Ouvinte.Prefixes.Add("http://localhost:" & Porta & "/")
+        Ouvinte.Prefixes.Add("http://localhost:8081/")
         Ouvinte.Start()
-        Console.WriteLine("WelvaBex stand-in on http://localhost:" & Porta & "/Service1.asmx")
+        Console.WriteLine("WelvaBex stand-in on http://localhost:8081/Service1.asmx")
         Do
             Dim Contexto As HttpListenerContext = Ouvinte.GetContext()
             Try
@@ -27,14 +26,15 @@ Public Module Servidor
                     Cabecalhos.Add(Nome)
                     Cabecalhos.Add(Contexto.Request.Headers(Nome))
                 Next
-                Dim Resposta As Aplicacao.Resposta
-                Try
-                    Resposta = Asp.Processa(Contexto.Request.HttpMethod, Contexto.Request.Url.AbsolutePath.TrimStart("/"c), Contexto.Request.Url.Query.TrimStart("?"c), Cabecalhos.ToArray(), Corpo.ToArray())
-                Catch ex As AppDomainUnloadedException
-                    ' ASP.NET unloads its domain when the files in bin change: start it again.
-                    Asp = CType(ApplicationHost.CreateApplicationHost(GetType(Aplicacao), "/", Pasta), Aplicacao)
-                    Resposta = Asp.Processa(Contexto.Request.HttpMethod, Contexto.Request.Url.AbsolutePath.TrimStart("/"c), Contexto.Request.Url.Query.TrimStart("?"c), Cabecalhos.ToArray(), Corpo.ToArray())
-                End Try
+                Dim Resposta As Aplicacao.Resposta = Nothing
+                Do While Resposta Is Nothing
+                    Try
+                        Resposta = Asp.Processa(Contexto.Request.HttpMethod, Contexto.Request.Url.AbsolutePath.TrimStart("/"c), Contexto.Request.Url.Query.TrimStart("?"c), Cabecalhos.ToArray(), Corpo.ToArray())
+                    Catch ex As AppDomainUnloadedException
+                        ' ASP.NET unloads its domain when the files in bin change: start it again.
+                        Asp = CType(ApplicationHost.CreateApplicationHost(GetType(Aplicacao), "/", Pasta), Aplicacao)
+                    End Try
+                Loop
                 Contexto.Response.StatusCode = Resposta.Status
                 For I As Integer = 0 To Resposta.Cabecalhos.Length - 1 Step 2
                     If String.Equals(Resposta.Cabecalhos(I), "Content-Type", StringComparison.OrdinalIgnoreCase) Then

@@ -55,7 +55,7 @@ Public Class StartTests
         Assert.Equal(Banco.Caminho, ModBranoLio.CAMINHOBANCO)
     End Sub
 
-    Private Shared Sub EscreveCfg(ByVal Senha As String)
+    Friend Shared Sub EscreveCfg(ByVal Senha As String)
         Dim C As New WindowsControlLibrary11.WayCrypt
         File.WriteAllLines(Cfg, {"localhost", "3050", "SYSDBA", C.Crypt(Senha, "MASTERKEY"), Banco.Caminho}, System.Text.Encoding.Unicode)
     End Sub

@@ -1,16 +1,9 @@
-Imports System.IO
-
 ''' <summary>frmAtuBanco and frmRegistro against the web service's stand-in (setup.sh starts it).</summary>
 Public Class WebServiceTests
 
-    Private Shared Sub EscreveCfg()
-        Dim C As New WindowsControlLibrary11.WayCrypt
-        File.WriteAllLines(ModBranoLio.AppPath() & "BranoLio.cfg", {"localhost", "3050", "SYSDBA", C.Crypt("masterkey", "MASTERKEY"), Banco.Caminho}, System.Text.Encoding.Unicode)
-    End Sub
-
     <Fact>
     Public Sub StartOnAVersionOneDatabaseRunsTheServedUpdate()
-        EscreveCfg()
+        StartTests.EscreveCfg("masterkey")
         Banco.Executa("alter table ITEMCERTIFICADO drop TIPOITEM")
         Banco.Executa("update CONFIGURACAO set VersaoBanco = 1")
         Try

@@ -6,7 +6,7 @@ set -e
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive
 apt-get update -q >/dev/null
-apt-get install -y -q mono-complete xvfb firebird3.0-server \
+apt-get install -y -q mono-complete xvfb openbox firebird3.0-server \
     cups printer-driver-cups-pdf poppler-utils >/dev/null
 
 # Firebird: the password is set in the security database while no server holds it open.

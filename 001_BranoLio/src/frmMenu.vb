@@ -127,6 +127,9 @@ Public Class frmMenu
 
         Me.lblNomeEmpresa.Text = ModBranoLio.FichaEmpresa.Nome
         Me.BringToFront()
+        ' Mono stacks the header picture over these two buttons of the top bar.
+        Me.Button1.BringToFront()
+        Me.cmdAtualizar.BringToFront()
         Dim ChaveTeste As String
         ' The key must be built after FichaEmpresa is filled, because it is derived from Nome and
         ' CNPJ and compared exactly.

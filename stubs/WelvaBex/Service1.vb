@@ -1,7 +1,7 @@
 ' Stand-in for the maker's web service (WelvaBex.Service1), which cannot be had here. It answers
 ' only what BranoLio calls: BuscaAtuBanco with the schema updates kept in AtuBanco.xml, and
 ' LerCliBranoLio / AtivaChaveBranoLio for the licence server, which always refuse.
-' Served by xsp4 on localhost (setup.sh starts it).
+' Served on localhost by stubs/WelvaBexHost (setup.sh starts it).
 Imports System.Web.Services
 
 

@@ -26,7 +26,13 @@ Module ModWayPreview
     ''' </summary>
     Public Sub Imprime()
         Dim Documento As New PrintDocument
-        Documento.DefaultPageSettings.Landscape = (WOrientacao <> TipoOrientacao.Retrato)
+        ' Landscape is the paper turned sideways: Mono's Landscape flag has CUPS turn the sheets
+        ' from the second on once more.
+        If WOrientacao <> TipoOrientacao.Retrato Then
+            With Documento.DefaultPageSettings.PaperSize
+                Documento.DefaultPageSettings.PaperSize = New PaperSize(.PaperName, .Height, .Width)
+            End With
+        End If
         PaginaImpressa = 0
         AddHandler Documento.PrintPage, AddressOf ImprimePagina
         Try
@@ -37,14 +43,15 @@ Module ModWayPreview
     End Sub
 
     Private Sub ImprimePagina(ByVal sender As Object, ByVal e As PrintPageEventArgs)
-        ' The page is drawn at 200 dpi into a picture that fills the sheet: Mono's printing surface
-        ' does not place text by the printer's resolution, a picture it places exactly.
+        ' The page is drawn at 200% into a 96 dpi picture that fills the sheet: Mono's printing
+        ' surface does not place text by the printer's resolution, a picture it places exactly; and
+        ' libgdiplus sizes fonts at 96 dpi whatever the picture's resolution, so the zoom scales.
         Dim Pagina As New frmWayPreview
-        Dim Imagem As New Bitmap(CInt(e.PageBounds.Width * 2), CInt(e.PageBounds.Height * 2))
-        Imagem.SetResolution(200, 200)
+        Dim Imagem As New Bitmap(CInt(e.PageBounds.Width * 1.92), CInt(e.PageBounds.Height * 1.92))
+        Imagem.SetResolution(96, 96)
         PaginaImpressa = PaginaImpressa + 1
         Pagina.G1 = Graphics.FromImage(Imagem)
-        Pagina.txtZoom.Text = "100"
+        Pagina.txtZoom.Text = "200"
         Pagina.lblPagina.Text = PaginaImpressa.ToString
         Pagina.Apresentar()
         e.Graphics.PageUnit = GraphicsUnit.Display

@@ -13,11 +13,11 @@ Public Class WayPreview
             Dim pd As New PrintDialog
 
             ' Portrait returns the page height and landscape the width, both taken from the same
-            ' default page bounds.
+            ' default paper size (under Mono, Bounds is the page less its margins).
             If WOrientacao = ModWayPreview.TipoOrientacao.Retrato Then
-                TamanhoPagina = pd.PrinterSettings.DefaultPageSettings.Bounds.Height / 39.36026936026936
+                TamanhoPagina = pd.PrinterSettings.DefaultPageSettings.PaperSize.Height / 39.36026936026936
             Else
-                TamanhoPagina = pd.PrinterSettings.DefaultPageSettings.Bounds.Width / 39.36026936026936
+                TamanhoPagina = pd.PrinterSettings.DefaultPageSettings.PaperSize.Width / 39.36026936026936
             End If
         End Get
     End Property

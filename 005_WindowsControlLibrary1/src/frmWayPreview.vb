@@ -43,16 +43,17 @@ Public Class frmWayPreview
             Me.Height = Screen.PrimaryScreen.WorkingArea.Height - 10
         End If
 
-        ' Any orientation other than portrait swaps the default printer's page bounds, so the
-        ' picture is wider than tall. Bounds are in hundredths of an inch and are used here as
+        ' Any orientation other than portrait swaps the default printer's paper size, so the
+        ' picture is wider than tall. Sizes are in hundredths of an inch and are used here as
         ' pixels, e.g. 850 x 1100 becomes 1100 x 850.
+        ' The paper size, not Bounds: under Mono, Bounds is the page less its margins.
         If WOrientacao <> TipoOrientacao.Retrato Then
-            Picture1.Width = PrintDialog1.PrinterSettings.DefaultPageSettings.Bounds.Height
-            Picture1.Height = PrintDialog1.PrinterSettings.DefaultPageSettings.Bounds.Width
+            Picture1.Width = PrintDialog1.PrinterSettings.DefaultPageSettings.PaperSize.Height
+            Picture1.Height = PrintDialog1.PrinterSettings.DefaultPageSettings.PaperSize.Width
             PrintDialog1.PrinterSettings.DefaultPageSettings.Landscape = True
         Else
-            Picture1.Width = PrintDialog1.PrinterSettings.DefaultPageSettings.Bounds.Width
-            Picture1.Height = PrintDialog1.PrinterSettings.DefaultPageSettings.Bounds.Height
+            Picture1.Width = PrintDialog1.PrinterSettings.DefaultPageSettings.PaperSize.Width
+            Picture1.Height = PrintDialog1.PrinterSettings.DefaultPageSettings.PaperSize.Height
             PrintDialog1.PrinterSettings.DefaultPageSettings.Landscape = False
         End If
 
@@ -347,11 +348,12 @@ Public Class frmWayPreview
     Private Sub Scroll_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Scroll.Scroll
         ' The arrow direction is inverted: the up arrow lowers NewValue and raises the zoom by the
         ' difference. LargeChange is 1, so each step is 1%.
+        ' The bar's Value, which the event has not moved yet: Mono passes OldValue as -1.
         Zoom = CInt(txtZoom.Text)
-        If e.NewValue < e.OldValue Then
-            Zoom = Zoom + (e.OldValue - e.NewValue)
+        If e.NewValue < Scroll.Value Then
+            Zoom = Zoom + (Scroll.Value - e.NewValue)
         Else
-            Zoom = Zoom - (e.NewValue - e.OldValue)
+            Zoom = Zoom - (e.NewValue - Scroll.Value)
         End If
 
         If Zoom = 0 Then

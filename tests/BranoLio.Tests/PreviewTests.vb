@@ -64,9 +64,9 @@ Public Class PreviewTests
                End Sub)
     End Sub
 
-    ''' <summary>Waits for the PDF printer's next file; returns, per printed page, how many of its
-    ''' points are dark (in a 50 dpi grey rendering).</summary>
-    Friend Shared Function PaginasImpressas(ByVal Imprimir As Action) As List(Of Integer)
+    ''' <summary>Waits for the PDF printer's next file; returns its pages rendered at the given
+    ''' resolution.</summary>
+    Friend Shared Function PaginasImpressas(ByVal Imprimir As Action, Optional ByVal Resolucao As Integer = 50) As List(Of Bitmap)
         Dim Pasta As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Directory.CreateDirectory(Pasta)
         For Each Arquivo As String In Directory.GetFiles(Pasta)
@@ -84,18 +84,19 @@ Public Class PreviewTests
             Thread.Sleep(500)
         Next
         Assert.NotNull(Pdf)
-        Process.Start("pdftoppm", "-r 50 -gray """ & Pdf & """ """ & Path.Combine(Pasta, "pagina") & """").WaitForExit()
-        Dim Escuros As New List(Of Integer)
-        For Each Imagem As String In Directory.GetFiles(Pasta, "pagina*.pgm").OrderBy(Function(N) N)
-            Dim Bytes() As Byte = File.ReadAllBytes(Imagem)
-            ' Binary PGM: three header lines (P5, size, maximum), then one byte per point.
-            Dim Inicio As Integer = 0
-            For Linha As Integer = 1 To 3
-                Inicio = Array.IndexOf(Bytes, CByte(10), Inicio) + 1
+        Process.Start("pdftoppm", "-r " & Resolucao & " -png """ & Pdf & """ """ & Path.Combine(Pasta, "pagina") & """").WaitForExit()
+        Return Directory.GetFiles(Pasta, "pagina*.png").OrderBy(Function(N) N).Select(Function(N) New Bitmap(N)).ToList()
+    End Function
+
+    ''' <summary>How many points of the picture (or of a part of it) are dark.</summary>
+    Friend Shared Function Escuros(ByVal Imagem As Bitmap, Optional ByVal Regiao As Rectangle = Nothing) As Integer
+        If Regiao.IsEmpty Then Regiao = New Rectangle(0, 0, Imagem.Width, Imagem.Height)
+        For X As Integer = Regiao.Left To Regiao.Right - 1
+            For Y As Integer = Regiao.Top To Regiao.Bottom - 1
+                Dim Cor As Color = Imagem.GetPixel(X, Y)
+                If (CInt(Cor.R) + Cor.G + Cor.B) / 3 < 200 Then Escuros += 1
             Next
-            Escuros.Add(Bytes.Skip(Inicio).Count(Function(B) B < 200))
         Next
-        Return Escuros
     End Function
 
     ''' <summary>The texts of one page of the report, read as the preview reads them.</summary>
@@ -112,7 +113,7 @@ Public Class PreviewTests
 
     <Fact>
     Public Sub DirectPrintingPrintsEveryPageOnItsOwnSheet()
-        Dim Paginas As List(Of Integer) = Nothing
+        Dim Paginas As List(Of Bitmap) = Nothing
         Ui.Run(Sub()
                    Dim Prev = Relatorio()
                    Prev.DiretoImpressora = True
@@ -123,6 +124,74 @@ Public Class PreviewTests
                    Assert.Contains("SEGUNDA PAGINA", TextosDaPagina(2))
                End Sub)
         Assert.Equal(2, Paginas.Count)
-        Assert.All(Paginas, Sub(Escuros) Assert.True(Escuros > 0))
+        Assert.All(Paginas, Sub(Pagina) Assert.True(Escuros(Pagina) > 0))
+    End Sub
+
+    <Fact>
+    Public Sub PreviewShowsTheWholePageAndTheArrowStepsTheZoomByOne()
+        Ui.Run(Sub()
+                   Dim Prev = Relatorio()
+                   ' Pages break at the sheet's height (A4).
+                   Assert.Equal(29.7, Prev.TamanhoPagina, 1)
+                   Prev.Apresenta(0)
+                   Dim F As Form = Preview()
+                   ' At 100 % (96 dpi) the picture reaches past the listings' right edge (20.1 cm) and footer (28.7 cm).
+                   Dim Figura As Control = Controle(F, "Picture1")
+                   Assert.True(Figura.Width * 25.4 / 96 > 201 And Figura.Height * 25.4 / 96 > 290)
+                   ' What a click on the zoom's up, then its down arrow does in Mono's ScrollBar.
+                   Dim Zoom As Control = Controle(F, "Scroll")
+                   Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                   GetType(ScrollBar).GetMethod("SmallDecrement", Privado).Invoke(Zoom, Nothing)
+                   Assert.Equal("101", Controle(F, "txtZoom").Text)
+                   GetType(ScrollBar).GetMethod("SmallIncrement", Privado).Invoke(Zoom, Nothing)
+                   Assert.Equal("100", Controle(F, "txtZoom").Text)
+                   Assert.Empty(Ui.Mensagens)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintedTextKeepsThePreviewsSize()
+        Dim NoPreview, Impresso As Integer
+        Ui.Run(Sub()
+                   Dim Prev As New WindowsControlLibrary1.WayPreview
+                   Prev.Prepara()
+                   Prev.NovaPagina()
+                   Prev.Texto(2, 2, 24, "E", "0", 1, 0, 0, "TEXTO DE TAMANHO CONHECIDO")
+                   Prev.Apresenta(0)
+                   Dim F As Form = Preview()
+                   NoPreview = Escuros(CType(F.GetType.GetField("B1", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F), Bitmap))
+                   F.Close()
+                   Prev.DiretoImpressora = True
+                   Impresso = Escuros(PaginasImpressas(Sub() Prev.Apresenta(0), 96)(0))
+                   Prev.DiretoImpressora = False
+               End Sub)
+        ' Both at 96 dpi: the text covers about as many points on paper as in the preview at 100 %.
+        Assert.InRange(Impresso / NoPreview, 0.8, 1.25)
+    End Sub
+
+    <Fact>
+    Public Sub LandscapeReportPrintsWholeOnLandscapeSheets()
+        Dim Paginas As List(Of Bitmap) = Nothing
+        Ui.Run(Sub()
+                   Dim Prev As New WindowsControlLibrary1.WayPreview
+                   Prev.Orientacao = WindowsControlLibrary1.WayPreview.TipoOrientacao.Paisagem
+                   Prev.Prepara()
+                   For Pagina As Integer = 1 To 2
+                       Prev.NovaPagina()
+                       Prev.BOX(1, 1, Prev.TamanhoPagina - 1, 28.7, "0", "BOX", 2)
+                   Next
+                   Prev.DiretoImpressora = True
+                   Paginas = PaginasImpressas(Sub() Prev.Apresenta(0))
+                   Prev.DiretoImpressora = False
+                   Prev.Orientacao = WindowsControlLibrary1.WayPreview.TipoOrientacao.Retrato
+               End Sub)
+        Assert.Equal(2, Paginas.Count)
+        For Each Pagina As Bitmap In Paginas
+            Assert.True(Pagina.Width > Pagina.Height)
+            ' The frame's right and bottom edges, 1 cm inside the sheet, are on the paper.
+            Assert.True(Escuros(Pagina, New Rectangle(Pagina.Width * 0.9, 0, Pagina.Width * 0.1, Pagina.Height)) > 0)
+            Assert.True(Escuros(Pagina, New Rectangle(0, Pagina.Height * 0.9, Pagina.Width, Pagina.Height * 0.1)) > 0)
+        Next
     End Sub
 End Class

@@ -85,7 +85,7 @@ Public Class ProdutosCertificadosTests
         Prepara()
         Banco.Executa("insert into PRODUTOS (ID_PRODUTO, NOME) values (1, 'BARRA REDONDA')")
         Banco.Executa("insert into CORRIDAS (ID_CORRIDA, ID_PRODUTO, ID_PESSOA, CORRIDA, ESPECIFICACAO, PADRAODIM, AN1, LIMESC) values (5, 1, 10, 'A123', 'SAE 1045', 'DIN 1013', '0,45', '350')")
-        Dim Paginas As List(Of Integer) = Nothing
+        Dim Paginas As List(Of Bitmap) = Nothing
         Dim Textos As String = Nothing
         Ui.Run(Sub()
                    ModBranoLio.AjustaDataAbreviada()
@@ -138,7 +138,7 @@ Public Class ProdutosCertificadosTests
         Assert.Equal("PED-77", CStr(Banco.Executa("select PEDIDO from CERTIFICADOS where ID_CERTIFICADO = 1")))
         Assert.Equal(5, CInt(Banco.Executa("select ID_CORRIDA from ITEMCERTIFICADO where ID_CERTIFICADO = 1")))
         Assert.Single(Paginas)
-        Assert.True(Paginas(0) > 0)
+        Assert.True(PreviewTests.Escuros(Paginas(0)) > 0)
         For Each Texto As String In {"CERTIFICADO DE QUALIDADE", "CLIFIN", "PED-77", "BARRA REDONDA", "A123", "DIN 1013", "C %", "0,45", "ESCOAMENTO", "350"}
             Assert.Contains(Texto, Textos)
         Next

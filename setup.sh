@@ -12,7 +12,7 @@ apt-get install -y -q mono-complete xvfb openbox firebird3.0-server \
 # Firebird: the password is set in the security database while no server holds it open.
 pkill -x fbguard || true
 pkill -x firebird || true
-sleep 1
+while pgrep -x firebird >/dev/null; do sleep 0.5; done
 echo "create or alter user SYSDBA password 'masterkey';" | \
     isql-fb -q -user SYSDBA /var/lib/firebird/3.0/system/security3.fdb
 /usr/sbin/fbguard -daemon -forever

@@ -13,8 +13,8 @@ Module ModBranoLio
         ' Randomize reseeds from the timer on every call, so calls close together can return the
         ' same value.
         Randomize()
-        ' CInt rounds half to even. With the defaults, Rnd() = 0.5 gives CInt(500.5) = 500.
-        subRandom = CInt(where_to_start + (upto - where_to_start + 1) * Rnd())
+        ' Int drops the fraction, so each value from where_to_start to upto is equally likely.
+        subRandom = Int(where_to_start + (upto - where_to_start + 1) * Rnd())
     End Function
 
     ''''''' subChrTran
@@ -27,8 +27,8 @@ Module ModBranoLio
         If Not vlrText = "" Then
             ' Repeats while a pass shortens the text, so removals cascade. Replacing "--" with "-"
             ' turns "----" into "--", then "-", then stops. A replacement of the same length as
-            ' chrDe runs one pass.
-            While resChar <> 0
+            ' chrDe, or a longer one, runs one pass.
+            While resChar > 0
                 lenText = vlrText.Length
                 vlrText = vlrText.Replace(chrDe, chrPara)
                 resChar = lenText - vlrText.Length
@@ -39,7 +39,7 @@ Module ModBranoLio
     ''''''' subValidaCNPJ
     ''''''' Checa dígitos veridificadores do CNPJ
     Public Function subValidaCNPJ(ByVal CNPJ As String) As Boolean
-        ' The length check uses the digits only, but the loops below index CNPJ itself.
+        ' The check runs on the digits only, so punctuated input is accepted.
         Dim aCNPJ As String = SoNumeros(CNPJ)
         Dim lenCNPJ As Byte = aCNPJ.Length
         Dim bytDV1, bytDV2 As Int16
@@ -59,7 +59,7 @@ Module ModBranoLio
         Else
             'DV1
             While bytAtu < 12
-                chrAtu = CNPJ.Substring(bytAtu, 1)
+                chrAtu = aCNPJ.Substring(bytAtu, 1)
                 bytMult = aDV1.GetValue(bytAtu)
                 ' The one-character string is converted to its digit value by late binding before
                 ' the multiply.
@@ -78,7 +78,7 @@ Module ModBranoLio
             bytAtu = 0
             bytSoma = 0
             While bytAtu < 13
-                chrAtu = CNPJ.Substring(bytAtu, 1)
+                chrAtu = aCNPJ.Substring(bytAtu, 1)
                 bytMult = aDV2.GetValue(bytAtu)
                 bytSoma += chrAtu * bytMult
                 bytAtu += 1
@@ -88,14 +88,14 @@ Module ModBranoLio
                 bytDV2 = 0
             End If
             '
-            blnResp = CInt(CNPJ.Substring(lenCNPJ - 2, 2)) = bytDV1 * 10 + bytDV2
+            blnResp = CInt(aCNPJ.Substring(lenCNPJ - 2, 2)) = bytDV1 * 10 + bytDV2
         End If
         subValidaCNPJ = blnResp
     End Function
 
     ''''''' subFinNumero
     ''''''' Conversão de numérico para string
-    Public Function subFinNumero(ByVal strValor As String) As Decimal
+    Public Function subFinNumero(ByVal strValor As String) As String
         If CDec(strValor) < 0 Then
             subFinNumero = "(" + String.Format("R$ {0:#,##0.00}", Math.Abs(CDec(strValor))) + ")"
         Else
@@ -105,12 +105,12 @@ Module ModBranoLio
 
     ''''''' subFinNumberFrom
     ''''''' Conversão de numérico para string
-    Public Function subFinNumberFrom(ByVal lngVal As Int64) As Decimal
+    Public Function subFinNumberFrom(ByVal lngVal As Int64) As String
         Dim bytST As Int16 = 23
         If lngVal < 0 Then
-            subFinNumberFrom = "(" + String.Format("R$ {0:#.##0,00}", Math.Abs(lngVal) / 100) + ")"
+            subFinNumberFrom = "(" + String.Format("R$ {0:#,##0.00}", Math.Abs(lngVal) / 100) + ")"
         Else
-            subFinNumberFrom = String.Format("R$ {0:#.##0,00}", lngVal / 100)
+            subFinNumberFrom = String.Format("R$ {0:#,##0.00}", lngVal / 100)
         End If
     End Function
     ''''''' subFinNumberTo
@@ -139,9 +139,9 @@ Module ModBranoLio
         Dim limite As Int16
         Dim nTot As Int16
         If lngVal >= 100 Then
-            strExtenso = " REAIS"
+            strExtenso = "REAIS"
         Else
-            strExtenso = " REAL"
+            strExtenso = "REAL"
         End If
         lngTam = 18
         ' Left-padded to 18 digits so the rightmost three-digit slice always exists, e.g. 1234
@@ -156,34 +156,34 @@ Module ModBranoLio
                 If nTot <> 0 Then
                     Dim nTamTot As Int16 = nTot.ToString.Length
                     If Not nTamTot = 3 Then
-                        nTot = Mid$(strVal.PadLeft(18, "0"), lngTam - 2 + nTamTot, 3 - nTamTot)
+                        nTot = Mid$(strVal.PadLeft(18, "0"), lngTam - nTamTot + 1, nTamTot)
                     End If
+                    ' Each word ends in a space, so the group words join the label and the rest.
                     Select Case limite
                         Case 1
                             strExtenso = UCase(subExtensoTrinca(nTot)) + strExtenso
                         Case 2
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + " MILHA" + IIf(nTot > 1, "ES", "O") + strExtenso
+                            strExtenso = UCase(subExtensoTrinca(nTot)) + "MIL " + strExtenso
                         Case 3
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + " MILHE" + IIf(nTot > 1, "S", "") + strExtenso
+                            strExtenso = UCase(subExtensoTrinca(nTot)) + "MILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
                         Case 4
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + " BILHE" + IIf(nTot > 1, "S", "O") + strExtenso
+                            strExtenso = UCase(subExtensoTrinca(nTot)) + "BILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
                         Case 5
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + " TRILHE" + IIf(nTot > 1, "S", "O") + strExtenso
+                            strExtenso = UCase(subExtensoTrinca(nTot)) + "TRILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
                         Case 6
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + " QUATRILHE" + IIf(nTot > 1, "S", "O") + strExtenso
+                            strExtenso = UCase(subExtensoTrinca(nTot)) + "QUATRILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
                     End Select
+                    lngTam = lngTam - 3
                     Exit For
                 Else
+                    ' A zero group writes nothing, and the next pass reads the next group.
                     lngTam = lngTam - 3
-                    If lngTam <= 4 Then
-                        Exit For
-                    End If
+                    Exit For
                 End If
             Next
         Next
-        ' A zero input walks every group down to lngTam 3, so "ZERO" is prefixed.
-        If lngTam <= 4 Then
-            strExtenso = "ZERO" + strExtenso
+        If lngVal = 0 Then
+            strExtenso = "ZERO " + strExtenso
         End If
 
         subFinNumberFromExt = strExtenso
@@ -257,46 +257,52 @@ Module ModBranoLio
                             strExtenso = "DEZENOVE "
                         Case Else
                             ' Other tens are prefixed to the unit word, e.g. "23" gives "VINTE E
-                            ' TRES ".
+                            ' TRES " and "20" gives "VINTE ".
+                            If lngResto > 19 And lngResto Mod 10 <> 0 Then strExtenso = "E " + strExtenso
                             Select Case CInt(Mid$(strVal, lngTam - 1, 1))
+                                Case 1
+                                    strExtenso = "DEZ "
                                 Case 2
-                                    strExtenso = "VINTE E " + strExtenso
+                                    strExtenso = "VINTE " + strExtenso
                                 Case 3
-                                    strExtenso = "TRINTA E " + strExtenso
+                                    strExtenso = "TRINTA " + strExtenso
                                 Case 4
-                                    strExtenso = "QUARENTA E " + strExtenso
+                                    strExtenso = "QUARENTA " + strExtenso
                                 Case 5
-                                    strExtenso = "CINQUENTA E " + strExtenso
+                                    strExtenso = "CINQUENTA " + strExtenso
                                 Case 6
-                                    strExtenso = "SESSENTA E " + strExtenso
+                                    strExtenso = "SESSENTA " + strExtenso
                                 Case 7
-                                    strExtenso = "SETENTA E " + strExtenso
+                                    strExtenso = "SETENTA " + strExtenso
                                 Case 8
-                                    strExtenso = "OITENTA E " + strExtenso
+                                    strExtenso = "OITENTA " + strExtenso
                                 Case 9
-                                    strExtenso = "NOVENTA E " + strExtenso
+                                    strExtenso = "NOVENTA " + strExtenso
                             End Select
                     End Select
                 Case 3
-                    Select Case lngResto
+                    ' The hundreds word is prefixed to the tens and units, e.g. "234" gives
+                    ' "DUZENTOS E TRINTA E QUATRO " and "100" gives "CEM ".
+                    If lngResto > 99 And lngResto Mod 100 <> 0 Then strExtenso = "E " + strExtenso
+                    Select Case CInt(Mid$(strVal, lngTam - 2, 1))
                         Case 1
-                            strExtenso = "CEM "
+                            strExtenso = IIf(lngResto = 100, "CEM ", "CENTO ") + strExtenso
                         Case 2
-                            strExtenso = "DUZENTOS E "
+                            strExtenso = "DUZENTOS " + strExtenso
                         Case 3
-                            strExtenso = "TREZENTOS E "
+                            strExtenso = "TREZENTOS " + strExtenso
                         Case 4
-                            strExtenso = "QUATROCENTOS E "
+                            strExtenso = "QUATROCENTOS " + strExtenso
                         Case 5
-                            strExtenso = "QUINHENTOS E "
+                            strExtenso = "QUINHENTOS " + strExtenso
                         Case 6
-                            strExtenso = "SEISCENTOS E "
+                            strExtenso = "SEISCENTOS " + strExtenso
                         Case 7
-                            strExtenso = "SETECENTOS E "
+                            strExtenso = "SETECENTOS " + strExtenso
                         Case 8
-                            strExtenso = "OITOCENTOS E "
+                            strExtenso = "OITOCENTOS " + strExtenso
                         Case 9
-                            strExtenso = "NOVECENTOS E "
+                            strExtenso = "NOVECENTOS " + strExtenso
                     End Select
             End Select
         Next
@@ -329,7 +335,7 @@ Module ModBranoLio
             Case "PIS"
                 strResp = SoNumeros(strVal)
                 If strResp.Length = 11 Then
-                    subFinStringTo = ""
+                    subFinStringTo = strResp
                 Else
                     subFinStringTo = strVal
                 End If
@@ -340,8 +346,9 @@ Module ModBranoLio
                 Else
                     subFinStringTo = strVal
                 End If
+            Case Else
+                subFinStringTo = strVal
         End Select
-        subFinStringTo = strResp
     End Function
 
     ''''''' subRestoModulo
@@ -354,7 +361,7 @@ Module ModBranoLio
     ''''''' subStrLeft
     ''''''' Retorna substring do caracter inicial
     Public Function subStrLeft(ByVal strText As String, ByVal lngLen As Int16) As String
-        subStrLeft = strText.Substring(0, lngLen - 1)
+        subStrLeft = strText.Substring(0, lngLen)
     End Function
 
 

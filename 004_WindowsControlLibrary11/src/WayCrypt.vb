@@ -26,7 +26,8 @@ Public Class WayCrypt
             If j = 4 Then matusalem = temp - (salasana - 3)
             If j = 5 Then matusalem = temp + (salasana - 5)
             matusalem = matusalem + j
-            Alldatatxt = Alldatatxt & Chr(matusalem)
+            ' Chr has no character outside 0-255: such a code is kept as a Unicode code unit.
+            Alldatatxt = Alldatatxt & If(matusalem < 0 Or matusalem > 255, ChrW(matusalem And &HFFFF), Chr(matusalem))
         Next i
         Return Alldatatxt
     End Function
@@ -44,6 +45,8 @@ Public Class WayCrypt
         j = 0
         For i = 1 To Len(texti)
             temp = Asc(Mid(texti, i, 1))
+            ' A character that is no ANSI one was written by ChrW: its code comes back through AscW.
+            If Chr(temp) <> Mid(texti, i, 1) Then temp = AscW(Mid(texti, i, 1)) - IIf(AscW(Mid(texti, i, 1)) > 32767, 65536, 0)
             j = j + 1
             If j = 6 Then
                 j = 0
@@ -56,7 +59,7 @@ Public Class WayCrypt
             If j = 4 Then matusalem = temp + (salasana - 3)
             If j = 5 Then matusalem = temp - (salasana - 5)
             matusalem = matusalem - j
-            Alldatatxt = Alldatatxt & Chr(matusalem)
+            Alldatatxt = Alldatatxt & If(matusalem < 0 Or matusalem > 255, ChrW(matusalem And &HFFFF), Chr(matusalem))
         Next i
         Return Alldatatxt
     End Function

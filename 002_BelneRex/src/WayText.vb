@@ -56,17 +56,19 @@ Public Class WayText : Inherits TextBox
             Text = MyBase.Text
         End Get
     End Property
-    ReadOnly Property Value() As VariantType
+    ''' <summary>
+    ''' The text as its type's value: a date, a whole number, an amount with its cents, or the text.
+    ''' </summary>
+    ReadOnly Property Value() As Object
         Get
             If TipoDeCampo = TipoCampo.Data Then
-                Value = CDate(Text).ToString
-                Value = CInt(Value)
+                Value = CDate(Text)
             ElseIf TipoDeCampo = TipoCampo.Inteiro Then
                 Value = CInt(Text)
             ElseIf TipoDeCampo = TipoCampo.Moeda Then
-                Value = CInt(CDbl(Text))
+                Value = CDec(Text)
             ElseIf TipoDeCampo = TipoCampo.Texto Then
-                Value = CInt(Text)
+                Value = Text
             Else
                 Value = TipoDeCampo
             End If

@@ -13,7 +13,7 @@ Public Class GaltaDex
     Private Ws_ApresentarBrowse As Boolean = True
     Private Ws_ApresentarID As Boolean = True
     Private Ws_SQLBuscarID As String = "Select Codigo, Nome, Telefone from <TABELA> where Codigo = #ID"
-    Private Ws_SQLBuscarDescricao As String = "Select Codigo, Nome, Telefone from <TABELA> where Nome like = '#DESCRICAO%'"
+    Private Ws_SQLBuscarDescricao As String = "Select Codigo, Nome, Telefone from <TABELA> where Nome like '#DESCRICAO%'"
     Private Ws_ColId As Integer = 0
     Private Ws_ColDescricao As Integer = 1
     Private Ws_StringConexao As String = "Provider=SQLOLEDB;networ library=DBMSSOCN;data source=127.0.0.1,1433;initial catalog=<BANCO>;UID=SA;PWD=;"
@@ -136,6 +136,8 @@ Public Class GaltaDex
     ' Shadows: Mono's own repaints call Control.Refresh (on Enabled changes, for one), and those
     ' must not run the lookup; the forms' calls to Refresh still do.
     Public Shadows Sub Refresh()
+        ' Each search starts uncancelled; only this raise's handlers may cancel it.
+        Cancel = False
         RaiseEvent AntesDeBuscarID(Cancel)
         If Cancel = True Then Exit Sub
         Buscar_ID(False)
@@ -334,6 +336,7 @@ Public Class GaltaDex
         If Asc(e.KeyChar) = 13 Then
             e.Handled = True
             If Trim(txtId.Text) = "" Then txtId.Text = Ws_ValorDefault
+            Cancel = False
             RaiseEvent AntesDeBuscarID(Cancel)
             If Cancel = True Then Exit Sub
             Buscar_ID(True)
@@ -359,7 +362,11 @@ Public Class GaltaDex
 
         If Trim(txtId.Text) = "" Then txtId.Text = Ws_ValorDefault
 
-        Ler_Id(txtId.Text)
+        ' A failed query was already reported, and leaves no valid record.
+        If Not Ler_Id(txtId.Text) Then
+            Ws_Valido = False
+            Exit Sub
+        End If
 
         If Ds.Tables(0).Rows.Count = 0 Then
             If EnviaMensagem = True Then MsgBox("Não encontrado!", MsgBoxStyle.OkOnly)
@@ -385,7 +392,7 @@ Public Class GaltaDex
 
     End Sub
 
-    Private Sub Ler_Id(ByVal Id As String)
+    Private Function Ler_Id(ByVal Id As String) As Boolean
 
         Try
             If Ws_TipoConexao = TipoBancoDados.SQLServer Then
@@ -399,33 +406,38 @@ Public Class GaltaDex
             MsgBox("Falha na conexão com o banco de dados!" & vbCrLf & _
                    SQL & vbCrLf & _
                    ex.Message)
-            Exit Sub
+            Exit Function
         End Try
 
         Try
-            Id = Replace(Id, "'", "''")
-            SQL = Replace(Ws_SQLBuscarID, "#ID", Id)
-            SQL = Replace(SQL, "#Id", Id)
-            SQL = Replace(SQL, "#id", Id)
+            ' The code goes to the query as the parameter @ID, never as SQL text.
+            SQL = Replace(Ws_SQLBuscarID, "#ID", "@ID")
+            SQL = Replace(SQL, "#Id", "@ID")
+            SQL = Replace(SQL, "#id", "@ID")
 
             BuscaControles()
 
             If Ws_TipoConexao = TipoBancoDados.SQLServer Then
                 DaSQL = New SqlDataAdapter(SQL, CnSQL)
+                DaSQL.SelectCommand.Parameters.AddWithValue("@ID", Id)
                 Ds.Clear()
                 DaSQL.Fill(Ds, "Registros")
                 CnSQL.Close()
             ElseIf Ws_TipoConexao = TipoBancoDados.FireBird Then
                 DaIB = New FbDataAdapter(SQL, CnIB)
+                DaIB.SelectCommand.Parameters.AddWithValue("@ID", Id)
                 Ds.Clear()
                 DaIB.Fill(Ds, "Registros")
                 CnIB.Close()
             ElseIf Ws_TipoConexao = TipoBancoDados.OLEDB Then
-                DaOLEDB = New OleDbDataAdapter(SQL, CnOLEDB)
+                ' OLE DB takes its parameters by position, marked "?".
+                DaOLEDB = New OleDbDataAdapter(Replace(SQL, "@ID", "?"), CnOLEDB)
+                DaOLEDB.SelectCommand.Parameters.AddWithValue("@ID", Id)
                 Ds.Clear()
                 DaOLEDB.Fill(Ds, "Registros")
                 CnOLEDB.Close()
             End If
+            Ler_Id = True
 
         Catch ex As Exception
             MsgBox("Falha na consulta!" & vbCrLf & _
@@ -433,7 +445,7 @@ Public Class GaltaDex
                    ex.Message)
         End Try
 
-    End Sub
+    End Function
 
 #End Region
 
@@ -453,6 +465,7 @@ Public Class GaltaDex
 
         If Asc(e.KeyChar) = 13 Then
             e.Handled = True
+            Cancel = False
             RaiseEvent AntesDeBuscarDescricao(Cancel)
             If Cancel = True Then Exit Sub
             Buscar_Descricao(txtNome.Text, True)
@@ -592,6 +605,7 @@ Public Class GaltaDex
         frmBrowse.strConexao = Ws_StringConexao
         frmBrowse.Ws_TipoConexao = Ws_TipoConexao
         frmBrowse.SQL = Me.SQL
+        frmBrowse.ID = txtId.Text
         If Not Me.Ws_AlturaBrowse = 0 Then frmBrowse.Height = Ws_AlturaBrowse
         If Not Me.Ws_LarguraBrowse = 0 Then frmBrowse.Width = Ws_LarguraBrowse
         Id_Browse = ""
@@ -603,6 +617,8 @@ Public Class GaltaDex
             Buscar_ID(False)
             frmBrowse = Nothing
         Else
+            ' Closed without a choice: no record was picked.
+            Ws_Valido = False
             frmBrowse = Nothing
         End If
     End Sub

@@ -5,6 +5,8 @@ Imports FirebirdSql.Data.FirebirdClient
 Public Class frmBrowse
     Private A As Int64
     Public SQL As String
+    ' The code for the @ID parameter of a query by code.
+    Public ID As String
 
     Public strConexao As Object
     'Declarar, no form que chama o BROWSE, um 'Public strConexao AS Object'
@@ -27,10 +29,11 @@ Public Class frmBrowse
 
 
     Private Sub frmBrowse_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        ' Activated fires every time the window regains focus, so the query is run again each
-        ' time. An empty or Nothing SQL skips it.
+        ' Activated fires every time the window regains focus, and the query is run on the first
+        ' one only: SQL is emptied after it. An empty or Nothing SQL skips it.
         If Trim(SQL) <> "" Then
             Consultar()
+            SQL = ""
         End If
 
     End Sub
@@ -60,16 +63,19 @@ Public Class frmBrowse
 
             If Ws_TipoConexao = TipoBancoDados.SQLServer Then
                 DadpSQL = New SqlDataAdapter(SQL, ConnSQL)
+                If InStr(SQL, "@ID") > 0 Then DadpSQL.SelectCommand.Parameters.AddWithValue("@ID", ID)
                 ' Fill opens a closed connection and returns it to its earlier state, so Close
                 ' leaves it closed either way.
                 DadpSQL.Fill(DSet, "Registros")
                 ConnSQL.Close()
             ElseIf Ws_TipoConexao = TipoBancoDados.FireBird Then
                 DadpIB = New FbDataAdapter(SQL, ConnIB)
+                If InStr(SQL, "@ID") > 0 Then DadpIB.SelectCommand.Parameters.AddWithValue("@ID", ID)
                 DadpIB.Fill(DSet, "Registros")
                 ConnIB.Close()
             ElseIf Ws_TipoConexao = TipoBancoDados.OLEDB Then
-                DadpOLEDB = New OleDbDataAdapter(SQL, ConnOLEDB)
+                DadpOLEDB = New OleDbDataAdapter(Replace(SQL, "@ID", "?"), ConnOLEDB)
+                If InStr(SQL, "@ID") > 0 Then DadpOLEDB.SelectCommand.Parameters.AddWithValue("@ID", ID)
                 DadpOLEDB.Fill(DSet, "Registros")
                 ConnOLEDB.Close()
             End If
@@ -101,8 +107,9 @@ Public Class frmBrowse
         If e.RowIndex < 0 Then
             Exit Sub
         End If
-        ' Rows whose first cell is blank are not picked. Trim turns Nothing into "".
-        If Trim(Grade.Rows(e.RowIndex).Cells(0).Value) <> "" Then
+        ' Rows whose first cell is blank are not picked. Convert.ToString turns Nothing and a
+        ' database null into "".
+        If Trim(Convert.ToString(Grade.Rows(e.RowIndex).Cells(0).Value)) <> "" Then
             lblLinha.Text = e.RowIndex
             Id_Browse = Grade.Rows(e.RowIndex).Cells(Coluna_ID).Value
             Me.Close()

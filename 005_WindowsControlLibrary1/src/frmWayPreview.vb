@@ -71,8 +71,7 @@ Public Class frmWayPreview
         Vertical.Maximum = Picture1.Height
         Horizontal.Maximum = Picture1.Width
 
-        ' Created once at the unzoomed size. Apresentar resizes Picture1 but keeps drawing into
-        ' this same bitmap.
+        ' Created at the unzoomed size. Apresentar makes it again whenever the zoom resizes Picture1.
         B1 = New Bitmap(Picture1.Width, Picture1.Height, Picture1.CreateGraphics)
         G1 = Graphics.FromImage(B1)
 
@@ -117,6 +116,18 @@ Public Class frmWayPreview
         Zoom = txtZoom.Text / 100
         Picture1.Width = CInt((OriginalWidth - 50) * Zoom)
         Picture1.Height = CInt((OriginalHeight - 50) * Zoom)
+        ' The page image and the scroll bars follow the zoomed size, so nothing past the unzoomed
+        ' page is cut off. A page drawn for the printer (no B1) keeps its own G1.
+        If B1 IsNot Nothing AndAlso (B1.Width <> Picture1.Width Or B1.Height <> Picture1.Height) Then
+            G1.Dispose()
+            B1.Dispose()
+            B1 = New Bitmap(Picture1.Width, Picture1.Height, Picture1.CreateGraphics)
+            G1 = Graphics.FromImage(B1)
+            G1.PageUnit = GraphicsUnit.Millimeter
+            G1.Clear(Color.White)
+            Vertical.Maximum = Picture1.Height
+            Horizontal.Maximum = Picture1.Width
+        End If
 
 
         If Tot_Paginas = 0 Then
@@ -242,11 +253,13 @@ Public Class frmWayPreview
                         ' Texto holds the image file path. A non-zero DeltaX stretches the image
                         ' to DeltaX by DeltaY, and zero draws it at natural size. A load failure
                         ' is reported and the next record is still drawn.
-                        If DeltaX <> 0 Then
-                            G1.DrawImage(Image.FromFile(Tabela.fields("Texto").value), X, Y, DeltaX, DeltaY)
-                        Else
-                            G1.DrawImage(Image.FromFile(Tabela.fields("Texto").value), X, Y)
-                        End If
+                        Using Figura As Image = Image.FromFile(Tabela.fields("Texto").value)
+                            If DeltaX <> 0 Then
+                                G1.DrawImage(Figura, X, Y, DeltaX, DeltaY)
+                            Else
+                                G1.DrawImage(Figura, X, Y)
+                            End If
+                        End Using
                     Catch ex As Exception
                         MsgBox(ex.Message)
                     End Try
@@ -313,7 +326,7 @@ Public Class frmWayPreview
             cmdImprimir.Focus()
             Exit Sub
         End If
-        If Not IsNumeric(e.KeyChar) And Not (Asc(e.KeyChar) = 18) Then
+        If Not IsNumeric(e.KeyChar) And Not (Asc(e.KeyChar) = 8) Then
             e.Handled = True
             e.KeyChar = Chr(0)
         End If
@@ -356,9 +369,11 @@ Public Class frmWayPreview
             Zoom = Zoom - (e.NewValue - Scroll.Value)
         End If
 
-        If Zoom = 0 Then
-            Zoom = 10
-            Scroll.Value = 10
+        ' Kept within 5 through 200, as the text box keeps it.
+        If Zoom < 5 Then
+            Zoom = 5
+        ElseIf Zoom > 200 Then
+            Zoom = 200
         End If
 
 
@@ -369,8 +384,6 @@ Public Class frmWayPreview
 
     ' Barra de rolar as paginas
     Private Sub cmdUltima_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUltima.Click
-        ' A Scroll value outside 5 through 200 would not be accepted, so the zoom reaches 0 only
-        ' through the text box value.
         If Not Abriu Then Exit Sub
         ' The last-page check compares against the total in lblTotPaginas, not against
         ' PaginaFinal.

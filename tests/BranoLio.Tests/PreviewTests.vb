@@ -151,6 +151,36 @@ Public Class PreviewTests
     End Sub
 
     <Fact>
+    Public Sub ZoomStaysInItsRangeAndTheEnlargedPageIsDrawnAndScrolledWhole()
+        Ui.Run(Sub()
+                   Dim Prev = Relatorio()
+                   Prev.Apresenta(0)
+                   Dim F As Form = Preview()
+                   Dim Privado = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                   Dim Zoom As Control = Controle(F, "txtZoom")
+                   Zoom.Text = "200"
+                   Zoom.GetType.GetMethod("OnLostFocus", Privado).Invoke(Zoom, {EventArgs.Empty})
+                   Dim Figura As Control = Controle(F, "Picture1")
+                   Dim Imagem As Bitmap = CType(F.GetType.GetField("B1", Privado).GetValue(F), Bitmap)
+                   Assert.Equal(Figura.Width, Imagem.Width)
+                   ' The frame's right edge at 200 % lies past the unzoomed page.
+                   Assert.True(Escuros(Imagem, New Rectangle(900, 0, Imagem.Width - 900, Imagem.Height)) > 0)
+                   Assert.Equal(Figura.Height, CType(Controle(F, "Vertical"), ScrollBar).Maximum)
+                   ' Typed 50, then the bar dragged to its maximum: the zoom stops at 5.
+                   Zoom.Text = "50"
+                   Zoom.GetType.GetMethod("OnLostFocus", Privado).Invoke(Zoom, {EventArgs.Empty})
+                   Dim Barra As ScrollBar = CType(Controle(F, "Scroll"), ScrollBar)
+                   GetType(ScrollBar).GetMethod("OnScroll", Privado).Invoke(Barra, {New ScrollEventArgs(ScrollEventType.ThumbTrack, Barra.Maximum)})
+                   Assert.Equal("5", Zoom.Text)
+                   Assert.Empty(Ui.Mensagens)
+                   ' The zoom is kept for the next preview: back to 100 %.
+                   Zoom.Text = "100"
+                   Zoom.GetType.GetMethod("OnLostFocus", Privado).Invoke(Zoom, {EventArgs.Empty})
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PrintedTextKeepsThePreviewsSize()
         Dim NoPreview, Impresso As Integer
         Ui.Run(Sub()

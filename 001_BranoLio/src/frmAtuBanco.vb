@@ -85,6 +85,7 @@ Public Class frmAtuBanco
             Me.Tag = 1
             Me.Cursor = Cursors.Default
             dsAtu = Nothing
+            Conex.Close()
             Conex = Nothing
             Comando = Nothing
             MsgBox("Fim da atualização!")
@@ -96,6 +97,7 @@ Public Class frmAtuBanco
             Me.lblMensagem.Text = ""
             Me.Progresso.Value = 0
             dsAtu = Nothing
+            Conex.Close()
             Conex = Nothing
             Comando = Nothing
             Me.Close()

@@ -56,9 +56,11 @@ Public Class frmBuscaCertificado
             Sq = Sq & " and C.ID_PESSOA = " & CLng(txtCliente.ID).ToString
         End If
 
-        ' The range filter is applied only when the start date is a valid date.
+        ' The range filter is applied only when the start date is a valid date; a blank end date
+        ' leaves the range open.
         If IsDate(txtData1.Text) Then
-            Sq = Sq & " and EMISSAO between " & DataSQL(txtData1.Text) & " and " & DataSQL(txtData2.Text)
+            Sq = Sq & " and EMISSAO >= " & DataSQL(txtData1.Text)
+            If IsDate(txtData2.Text) Then Sq = Sq & " and EMISSAO <= " & DataSQL(txtData2.Text)
         End If
 
         ' This check runs after the grid was cleared, so a rejected value leaves the grid empty.

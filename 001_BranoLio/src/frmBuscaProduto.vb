@@ -131,8 +131,11 @@ Public Class frmBuscaProduto
 
     Private Sub txtFornecedor_AntesDeBuscarID1(ByRef Cancel As Boolean) Handles txtFornecedor.AntesDeBuscarID
 
-        ' A zero code cancels the lookup and shows all suppliers instead of searching for supplier
-        ' 0.
+        ' A zero or empty code cancels the lookup and shows all suppliers instead of searching for
+        ' supplier 0.
+        If Trim(Me.txtFornecedor.ID) = "" Then
+            Me.txtFornecedor.ID = 0
+        End If
         If CDbl(Me.txtFornecedor.ID) = 0 Then
 
             Cancel = True

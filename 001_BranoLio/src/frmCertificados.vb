@@ -197,7 +197,7 @@ Public Class frmCertificados
             Endereco2 = Ds.Tables("Config").Rows(0).Item("Endereco2").ToString
             Endereco3 = Ds.Tables("Config").Rows(0).Item("Endereco3").ToString
             Endereco4 = Ds.Tables("Config").Rows(0).Item("Endereco4").ToString
-            QuadroEsq = Ds.Tables("Config").Rows(0).Item("QuadroEsq").ToString
+            QuadroEsq = Val(Ds.Tables("Config").Rows(0).Item("QuadroEsq").ToString)
             QuadroCent = Ds.Tables("Config").Rows(0).Item("QuadroCent").ToString
             QuadroEspLinhas = Ds.Tables("Config").Rows(0).Item("QuadroEspLinhas").ToString
             ItensNumSeq = Ds.Tables("Config").Rows(0).Item("ItensNumSeq").ToString
@@ -253,7 +253,7 @@ Public Class frmCertificados
             ImpObser = Ds.Tables("Config").Rows(0).Item("ImpObser").ToString
             ImpEspLinhas = Ds.Tables("Config").Rows(0).Item("ImpEspLinhas").ToString
             RodTexto = Ds.Tables("Config").Rows(0).Item("RodTexto").ToString
-            RodTamLinha = Ds.Tables("Config").Rows(0).Item("RodTamLinha").ToString
+            RodTamLinha = Val(Ds.Tables("Config").Rows(0).Item("RodTamLinha").ToString)
             Reticulas = Ds.Tables("Config").Rows(0).Item("Reticulas").ToString
 
         End If
@@ -584,6 +584,7 @@ Public Class frmCertificados
 
             Catch Erro As Exception
                 Cmd.Transaction.Rollback()
+                Cn.Close()
                 MsgBox("Falha na gravação!" & vbCrLf & Erro.Message.ToString)
                 Exit Sub
             End Try

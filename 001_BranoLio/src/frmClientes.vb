@@ -393,6 +393,7 @@ Public Class frmClientes
                 Busca.Text = txtFantasia.Text
             Catch ex As Exception
                 Cmd.Transaction.Rollback()
+                Cn.Close()
                 MsgBox("Falha na gravação!" + Chr(13) + Chr(10) + ex.Message.ToString)
             End Try
         Catch ex2 As Exception

@@ -112,9 +112,8 @@ Partial Public Class frmConfigCert
 		Endereco3 = txtEndereco3.Text
 		Endereco4 = txtEndereco4.Text
 
-		' CDbl throws on an empty or non-numeric box. The same holds for the implicit
-		' String-to-Double conversion of txtRodTamLinha below.
-		QuadroEsq = CDbl(txtQuadroEsq.Text)
+		' Val reads an empty or non-numeric box as 0, as it does for txtRodTamLinha below.
+		QuadroEsq = Val(txtQuadroEsq.Text)
 		If chkQuadroCent.Checked = True Then
 			QuadroCent = "1"
 		Else
@@ -178,7 +177,7 @@ Partial Public Class frmConfigCert
 		ImpEspLinhas = pnImpEspLinhas.Tag
 
 		RodTexto = txtRodTexto.Text
-		RodTamLinha = txtRodTamLinha.Text
+		RodTamLinha = Val(txtRodTamLinha.Text)
 		If chkReticulas.Checked = True Then
 			Reticulas = "1"
 		Else

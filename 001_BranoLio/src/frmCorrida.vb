@@ -118,7 +118,7 @@ Public Class frmCorrida
                     End If
                     Campo = ObjetoVerificado.WayFieldDs
                     If Trim(Campo) <> "" Then
-                        If Not IsDBNull(Dr(Campo).ToString) Then
+                        If Not IsDBNull(Dr(Campo)) Then
                             ObjetoVerificado.Text = Dr(Campo).ToString
                         Else
                             ObjetoVerificado.Text = ObjetoVerificado.WayDefaultValue
@@ -138,7 +138,7 @@ Public Class frmCorrida
                     End If
                     Campo = ObjetoVerificado.WayFieldDs
                     If Trim(Campo) <> "" Then
-                        If Not IsDBNull(Dr(Campo).ToString) Then
+                        If Not IsDBNull(Dr(Campo)) Then
                             ObjetoVerificado.Text = Dr(Campo).ToString
                         Else
                             ObjetoVerificado.Text = ObjetoVerificado.WayDefaultValue
@@ -157,7 +157,7 @@ Public Class frmCorrida
                     End If
                     Campo = ObjetoVerificado.WayFieldDs
                     If Trim(Campo) <> "" Then
-                        If Not IsDBNull(Dr(Campo).ToString) Then
+                        If Not IsDBNull(Dr(Campo)) Then
                             ObjetoVerificado.Text = Dr(Campo).ToString
                         Else
                             ObjetoVerificado.Text = ObjetoVerificado.WayDefaultValue
@@ -177,7 +177,7 @@ Public Class frmCorrida
                     End If
                     Campo = ObjetoVerificado.WayFieldDs
                     If Trim(Campo) <> "" Then
-                        If Not IsDBNull(Dr(Campo).ToString) Then
+                        If Not IsDBNull(Dr(Campo)) Then
                             ObjetoVerificado.Text = Dr(Campo).ToString
                         Else
                             ObjetoVerificado.Text = ObjetoVerificado.WayDefaultValue
@@ -378,6 +378,7 @@ Public Class frmCorrida
                 Me.Close()
             Catch ex As Exception
                 Cmd.Transaction.Rollback()
+                Cn.Close()
                 MsgBox("Falha na gravação!" & vbNewLine & ex.Message.ToString)
             End Try
         Catch ex As Exception

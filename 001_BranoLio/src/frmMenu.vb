@@ -154,6 +154,8 @@ Public Class frmMenu
         If resp = True Then
             intVersao = CInt(dtr.Item("VersaoBanco"))
         End If
+        If dtr IsNot Nothing Then dtr.Close()
+        cn.Close()
         ' The required schema version is the text of lblVersaoBanco.
         If intVersao < CInt(Me.lblVersaoBanco.Text) Then
             frmAtuBanco.txtVersaoAtual.Text = intVersao

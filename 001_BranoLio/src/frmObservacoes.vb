@@ -92,9 +92,11 @@ Public Class frmObservacoes
                 ' The demo limit is applied when a new entry is started. With 5 or more rows
                 ' already stored, no new one can be begun.
                 If Dr.Item("Resultado") >= 5 Then
+                    Dr.Close()
                     MsgBox("A versão de Demonstração não permite cadastrar mais que 5 registros!")
                     Exit Sub
                 End If
+                Dr.Close()
             End If
         End If
         ' The next code is max + 1, and an empty table gives 1. It is only a proposal; the save
@@ -102,6 +104,7 @@ Public Class frmObservacoes
         If Ler_Registro("Select (coalesce(max(Id_Observacao),0) + 1) as Resultado from Observacoes", Cn, Dr) Then
             Limpa_Controles()
             txtCodigo.Text = Dr.Item("Resultado").ToString
+            Dr.Close()
         End If
         cmdGravar.Tag = "I"
         Inicia_Edicao()
@@ -201,6 +204,8 @@ Public Class frmObservacoes
                 Exit Sub
             End If
         End If
+        ' The check's reader is closed before the transaction runs on the same connection.
+        If Dr IsNot Nothing Then Dr.Close()
         Dim Comando As String
         Try
             If Cn.State = ConnectionState.Closed Then
@@ -426,6 +431,7 @@ Public Class frmObservacoes
                 Contlin = Contlin + 0.4
             End If
         End While
+        Dr.Close()
         '' Apresenta a impressão na tela
         Prev.Apresenta(1)
         Cursor = Cursors.Default

@@ -120,7 +120,7 @@ Public Class frmProdutos
                 If Txt.WayNameDs = "Tabela" Then
                     Campo = Txt.WayFieldDs
                     If Trim(Campo) <> "" Then
-                        If Not IsDBNull(Dr.Item(Campo).ToString) Then
+                        If Not IsDBNull(Dr.Item(Campo)) Then
                             Txt.Text = Dr.Item(Campo).ToString
                         End If
                     End If
@@ -238,6 +238,7 @@ Public Class frmProdutos
                 Me.Busca.Text = Me.txtNome.Text
             Catch ex As Exception
                 Cmd.Transaction.Rollback()
+                Cn.Close()
                 MsgBox("Falha na gravação!" & vbCrLf & ex.Message.ToString)
             End Try
         Catch ex As Exception
@@ -423,6 +424,7 @@ Public Class frmProdutos
             Cn.Close()
             Cmd.Dispose()
         Catch ex As Exception
+            Cn.Close()
             MsgBox("Falha na exclusão!" & vbCr & ex.Message)
         End Try
     End Sub

@@ -19,7 +19,7 @@ Public Class frmSQL
         Catch ex As Exception
             MsgBox("Falha na conexão com o banco de dados!" & vbCrLf & ex.Message)
         Finally
-            Conexao = Nothing
+            If Conexao IsNot Nothing Then Conexao.Close()
         End Try
     End Sub
 
@@ -56,7 +56,7 @@ Public Class frmSQL
         Catch ex As Exception
             MsgBox("Falha na conexão com o banco de dados!" & vbCrLf & ex.Message)
         Finally
-            Conexao = Nothing
+            If Conexao IsNot Nothing Then Conexao.Close()
         End Try
 
     End Sub
@@ -98,7 +98,7 @@ Public Class frmSQL
         Catch ex As Exception
             MsgBox("Falha na execução!" & vbCrLf & ex.Message)
         Finally
-            Conexao = Nothing
+            If Conexao IsNot Nothing Then Conexao.Close()
         End Try
 
     End Sub

@@ -94,6 +94,9 @@ Public Class ConfigCertTests
                    Assert.Equal("", F.pnAnEspLinhas.Tag)
                    F.optAnFinas.Checked = True
                    Assert.Equal("0", F.pnAnEspLinhas.Tag)
+                   ' Blank margin and footer rule length, as when no rule is wanted.
+                   F.txtQuadroEsq.Text = ""
+                   F.txtRodTamLinha.Text = ""
                    Assert.Equal("1", PreviewTests.PaginasMostradas(Sub() F.cmdTeste.PerformClick()))
                    Assert.Empty(Ui.Mensagens)
                    F.Close()

@@ -33,6 +33,8 @@ Public Class ObservacoesSqlTests
     Public Sub SqlConsoleListsColumnsRunsSelectsAndCommandsAndReportsFailures()
         Banco.Conecta()
         Banco.Executa("delete from OBSERVACOES where ID_OBSERVACAO = 99")
+        Dim Conexoes As String = "select count(*) from MON$ATTACHMENTS where MON$SYSTEM_FLAG = 0"
+        Dim Antes As Integer = CInt(Banco.Executa(Conexoes))
         Ui.Run(Sub()
                    Dim F As frmSQL = Programa.Forms.frmSQL
                    F.Show()
@@ -59,5 +61,7 @@ Public Class ObservacoesSqlTests
                    F.Close()
                    Programa.Forms.frmSQL = Nothing
                End Sub)
+        ' Each step gave its connection back: the console leaves none open.
+        Assert.InRange(CInt(Banco.Executa(Conexoes)) - Antes, 0, 1)
     End Sub
 End Class

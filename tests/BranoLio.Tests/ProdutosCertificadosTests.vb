@@ -64,6 +64,9 @@ Public Class ProdutosCertificadosTests
                    Ui.QuandoAbrir("frmBuscaProduto", Sub(B)
                                                          Dim Busca As frmBuscaProduto = CType(B, frmBuscaProduto)
                                                          Busca.txtCorrida.Text = "a123"
+                                                         ' The supplier code cleared means all suppliers.
+                                                         Busca.txtFornecedor.ID = ""
+                                                         Busca.txtFornecedor.Refresh()
                                                          Busca.cmdConsultar.PerformClick()
                                                          Evento(Busca.Grade, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
                                                      End Sub)
@@ -93,6 +96,7 @@ Public Class ProdutosCertificadosTests
                    Config.Show()
                    Config.txtAn1.Text = "C %"
                    Config.txtLEsc1.Text = "ESCOAMENTO"
+                   Config.txtRodTamLinha.Text = ""
                    Config.cmdGravar.PerformClick()
                    Config.Close()
                    Dim F As frmCertificados = Programa.Forms.frmCertificados
@@ -120,6 +124,8 @@ Public Class ProdutosCertificadosTests
                    Ui.QuandoAbrir("frmBuscaCertificado", Sub(B)
                                                              Dim Busca As frmBuscaCertificado = CType(B, frmBuscaCertificado)
                                                              Busca.txtCorrida.Text = "a123"
+                                                             ' From a start date on, the end date left blank.
+                                                             Busca.txtData1.Text = "01/01/2000"
                                                              Busca.cmdConsultar.PerformClick()
                                                              Evento(Busca.Grade, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
                                                          End Sub)

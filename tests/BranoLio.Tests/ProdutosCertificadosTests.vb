@@ -64,9 +64,6 @@ Public Class ProdutosCertificadosTests
                    Ui.QuandoAbrir("frmBuscaProduto", Sub(B)
                                                          Dim Busca As frmBuscaProduto = CType(B, frmBuscaProduto)
                                                          Busca.txtCorrida.Text = "a123"
-                                                         ' The supplier code cleared means all suppliers.
-                                                         Busca.txtFornecedor.ID = ""
-                                                         Busca.txtFornecedor.Refresh()
                                                          Busca.cmdConsultar.PerformClick()
                                                          Evento(Busca.Grade, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
                                                      End Sub)

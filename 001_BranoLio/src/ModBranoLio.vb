@@ -135,7 +135,6 @@ Module ModBranoLio
         Dim lngPos As Int16
         Dim lngResto As Int16
         Dim lngTempo As Int16
-        Dim iPos As Int32
         Dim limite As Int16
         Dim nTot As Int16
         If lngVal >= 100 Then
@@ -148,39 +147,30 @@ Module ModBranoLio
         ' becomes "000000000000001234".
         strVal = SoNumeros(lngVal.ToString).PadLeft(18, "0")
         For limite = 1 To 6
-            For iPos = 1 To 65535
-                nTot = Microsoft.VisualBasic.Val(strVal.Substring(lngTam - 3, 3))
-                If nTot < 0 Then
-                    nTot = 0 - nTot
-                End If
-                If nTot <> 0 Then
-                    Dim nTamTot As Int16 = nTot.ToString.Length
-                    If Not nTamTot = 3 Then
-                        nTot = Mid$(strVal.PadLeft(18, "0"), lngTam - nTamTot + 1, nTamTot)
-                    End If
-                    ' Each word ends in a space, so the group words join the label and the rest.
-                    Select Case limite
-                        Case 1
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + strExtenso
-                        Case 2
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + "MIL " + strExtenso
-                        Case 3
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + "MILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
-                        Case 4
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + "BILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
-                        Case 5
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + "TRILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
-                        Case 6
-                            strExtenso = UCase(subExtensoTrinca(nTot)) + "QUATRILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
-                    End Select
-                    lngTam = lngTam - 3
-                    Exit For
-                Else
-                    ' A zero group writes nothing, and the next pass reads the next group.
-                    lngTam = lngTam - 3
-                    Exit For
-                End If
-            Next
+            nTot = Microsoft.VisualBasic.Val(strVal.Substring(lngTam - 3, 3))
+            If nTot < 0 Then
+                nTot = 0 - nTot
+            End If
+            ' A zero group writes nothing. Each word ends in a space, so the group words join the
+            ' label and the rest.
+            If nTot <> 0 Then
+                Select Case limite
+                    Case 1
+                        strExtenso = UCase(subExtensoTrinca(nTot)) + strExtenso
+                    Case 2
+                        strExtenso = UCase(subExtensoTrinca(nTot)) + "MIL " + strExtenso
+                    Case 3
+                        strExtenso = UCase(subExtensoTrinca(nTot)) + "MILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
+                    Case 4
+                        strExtenso = UCase(subExtensoTrinca(nTot)) + "BILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
+                    Case 5
+                        strExtenso = UCase(subExtensoTrinca(nTot)) + "TRILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
+                    Case 6
+                        strExtenso = UCase(subExtensoTrinca(nTot)) + "QUATRILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
+                End Select
+            End If
+            ' Each pass reads the next group to the left.
+            lngTam = lngTam - 3
         Next
         If lngVal = 0 Then
             strExtenso = "ZERO " + strExtenso

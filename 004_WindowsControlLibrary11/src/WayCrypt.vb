@@ -27,7 +27,7 @@ Public Class WayCrypt
             If j = 5 Then matusalem = temp + (salasana - 5)
             matusalem = matusalem + j
             ' Chr has no character outside 0-255: such a code is kept as a Unicode code unit.
-            Alldatatxt = Alldatatxt & If(matusalem < 0 Or matusalem > 255, ChrW(matusalem And &HFFFF), Chr(matusalem))
+            Alldatatxt = Alldatatxt & If(matusalem < 0 Or matusalem > 255, ChrW(matusalem), Chr(matusalem))
         Next i
         Return Alldatatxt
     End Function
@@ -45,8 +45,10 @@ Public Class WayCrypt
         j = 0
         For i = 1 To Len(texti)
             temp = Asc(Mid(texti, i, 1))
-            ' A character that is no ANSI one was written by ChrW: its code comes back through AscW.
-            If Chr(temp) <> Mid(texti, i, 1) Then temp = AscW(Mid(texti, i, 1)) - IIf(AscW(Mid(texti, i, 1)) > 32767, 65536, 0)
+            ' A character that is no ANSI one was written by ChrW: its code comes back through AscW,
+            ' and a code past 32767 stood for a negative one.
+            If Chr(temp) <> Mid(texti, i, 1) Then temp = AscW(Mid(texti, i, 1))
+            If temp > 32767 Then temp = temp - 65536
             j = j + 1
             If j = 6 Then
                 j = 0
@@ -59,7 +61,7 @@ Public Class WayCrypt
             If j = 4 Then matusalem = temp + (salasana - 3)
             If j = 5 Then matusalem = temp - (salasana - 5)
             matusalem = matusalem - j
-            Alldatatxt = Alldatatxt & If(matusalem < 0 Or matusalem > 255, ChrW(matusalem And &HFFFF), Chr(matusalem))
+            Alldatatxt = Alldatatxt & If(matusalem < 0 Or matusalem > 255, ChrW(matusalem), Chr(matusalem))
         Next i
         Return Alldatatxt
     End Function

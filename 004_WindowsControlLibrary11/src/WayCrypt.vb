@@ -3,14 +3,13 @@ Public Class WayCrypt
         ' crypt
         On Error Resume Next
         Dim Alldatatxt As String = ""
-        Dim indexchar As Long = 1
-        Dim temp, j, i, matusalem As Long
-        For i = indexchar To Len(salasana)
+        Dim temp, j, i, Codigo As Long
+        For i = 1 To Len(salasana)
             temp = Asc(Mid(salasana, i, 1))
-            matusalem = matusalem + temp
+            Codigo = Codigo + temp
         Next i
-        matusalem = Int(matusalem * 0.1 / 6)
-        salasana = matusalem
+        Codigo = Int(Codigo * 0.1 / 6)
+        salasana = Codigo
         j = 0
         For i = 1 To Len(texti)
             temp = Asc(Mid(texti, i, 1))
@@ -18,30 +17,29 @@ Public Class WayCrypt
             If j = 6 Then
                 j = 0
             End If
-            matusalem = 0
-            If j = 0 Then matusalem = temp - (salasana - 2)
-            If j = 1 Then matusalem = temp + (salasana - 5)
-            If j = 2 Then matusalem = temp - (salasana - 4)
-            If j = 3 Then matusalem = temp + (salasana - 2)
-            If j = 4 Then matusalem = temp - (salasana - 3)
-            If j = 5 Then matusalem = temp + (salasana - 5)
-            matusalem = matusalem + j
+            Codigo = 0
+            If j = 0 Then Codigo = temp - (salasana - 2)
+            If j = 1 Then Codigo = temp + (salasana - 5)
+            If j = 2 Then Codigo = temp - (salasana - 4)
+            If j = 3 Then Codigo = temp + (salasana - 2)
+            If j = 4 Then Codigo = temp - (salasana - 3)
+            If j = 5 Then Codigo = temp + (salasana - 5)
+            Codigo = Codigo + j
             ' Chr has no character outside 0-255: such a code is kept as a Unicode code unit.
-            Alldatatxt = Alldatatxt & If(matusalem < 0 Or matusalem > 255, ChrW(matusalem), Chr(matusalem))
+            Alldatatxt = Alldatatxt & If(Codigo < 0 Or Codigo > 255, ChrW(Codigo), Chr(Codigo))
         Next i
         Return Alldatatxt
     End Function
     Public Function DeCrypt(ByVal texti, ByVal salasana) As String
         Dim Alldatatxt As String = ""
         On Error Resume Next
-        Dim indexchar As Long = 1
-        Dim temp, j, i, matusalem As Long
-        For i = indexchar To Len(salasana)
+        Dim temp, j, i, Codigo As Long
+        For i = 1 To Len(salasana)
             temp = Asc(Mid(salasana, i, 1))
-            matusalem = matusalem + temp
+            Codigo = Codigo + temp
         Next i
-        matusalem = Int(matusalem * 0.1 / 6)
-        salasana = matusalem
+        Codigo = Int(Codigo * 0.1 / 6)
+        salasana = Codigo
         j = 0
         For i = 1 To Len(texti)
             temp = Asc(Mid(texti, i, 1))
@@ -53,20 +51,20 @@ Public Class WayCrypt
             If j = 6 Then
                 j = 0
             End If
-            matusalem = 0
-            If j = 0 Then matusalem = temp + (salasana - 2)
-            If j = 1 Then matusalem = temp - (salasana - 5)
-            If j = 2 Then matusalem = temp + (salasana - 4)
-            If j = 3 Then matusalem = temp - (salasana - 2)
-            If j = 4 Then matusalem = temp + (salasana - 3)
-            If j = 5 Then matusalem = temp - (salasana - 5)
-            matusalem = matusalem - j
-            Alldatatxt = Alldatatxt & If(matusalem < 0 Or matusalem > 255, ChrW(matusalem), Chr(matusalem))
+            Codigo = 0
+            If j = 0 Then Codigo = temp + (salasana - 2)
+            If j = 1 Then Codigo = temp - (salasana - 5)
+            If j = 2 Then Codigo = temp + (salasana - 4)
+            If j = 3 Then Codigo = temp - (salasana - 2)
+            If j = 4 Then Codigo = temp + (salasana - 3)
+            If j = 5 Then Codigo = temp - (salasana - 5)
+            Codigo = Codigo - j
+            Alldatatxt = Alldatatxt & If(Codigo < 0 Or Codigo > 255, ChrW(Codigo), Chr(Codigo))
         Next i
         Return Alldatatxt
     End Function
 
-    Private Sub UserControl1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub WayCrypt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 End Class

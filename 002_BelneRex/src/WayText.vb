@@ -220,7 +220,7 @@ Public Class WayText : Inherits TextBox
             End If
         End If
 
-        ' tratando dataa
+        ' tratando data
         If TipoDeCampo = TipoCampo.Data Then
             If e.KeyChar <> vbBack And Not IsNumeric(e.KeyChar) Then
                 e.Handled = True
@@ -236,7 +236,7 @@ Public Class WayText : Inherits TextBox
         If Texto = "" Then
             Exit Function
         End If
-        If (Formato) = "" Then
+        If Formato = "" Then
             Exit Function
         End If
 

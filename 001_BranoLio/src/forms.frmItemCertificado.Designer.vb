@@ -145,7 +145,7 @@ Partial Class frmItemCertificado
         Me.txtProduto.ID = ""
         Me.txtProduto.Location = New System.Drawing.Point(103, 5)
         Me.txtProduto.Name = "txtProduto"
-        Me.txtProduto.ReaOnly = False
+        Me.txtProduto.Way_ReadOnly = False
         Me.txtProduto.Size = New System.Drawing.Size(429, 20)
         Me.txtProduto.TabIndex = 0
         Me.txtProduto.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird

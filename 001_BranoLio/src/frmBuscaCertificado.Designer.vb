@@ -339,7 +339,7 @@ Partial Class frmBuscaCertificado
         Me.txtCliente.ID = ""
         Me.txtCliente.Location = New System.Drawing.Point(12, 20)
         Me.txtCliente.Name = "txtCliente"
-        Me.txtCliente.ReaOnly = False
+        Me.txtCliente.Way_ReadOnly = False
         Me.txtCliente.Size = New System.Drawing.Size(337, 20)
         Me.txtCliente.TabIndex = 0
         Me.txtCliente.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird

@@ -187,7 +187,7 @@ Partial Class frmBuscaProduto
         Me.txtFornecedor.ID = ""
         Me.txtFornecedor.Location = New System.Drawing.Point(12, 20)
         Me.txtFornecedor.Name = "txtFornecedor"
-        Me.txtFornecedor.ReaOnly = False
+        Me.txtFornecedor.Way_ReadOnly = False
         Me.txtFornecedor.Size = New System.Drawing.Size(438, 20)
         Me.txtFornecedor.TabIndex = 1
         Me.txtFornecedor.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird

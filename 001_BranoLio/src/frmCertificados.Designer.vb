@@ -100,7 +100,7 @@ Partial Class frmCertificados
         Me.Busca.ID = ""
         Me.Busca.Location = New System.Drawing.Point(144, 16)
         Me.Busca.Name = "Busca"
-        Me.Busca.ReaOnly = False
+        Me.Busca.Way_ReadOnly = False
         Me.Busca.Size = New System.Drawing.Size(398, 20)
         Me.Busca.TabIndex = 0
         Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird
@@ -743,7 +743,7 @@ Partial Class frmCertificados
         Me.txtObservacoes.ID = ""
         Me.txtObservacoes.Location = New System.Drawing.Point(172, 325)
         Me.txtObservacoes.Name = "txtObservacoes"
-        Me.txtObservacoes.ReaOnly = False
+        Me.txtObservacoes.Way_ReadOnly = False
         Me.txtObservacoes.Size = New System.Drawing.Size(412, 20)
         Me.txtObservacoes.TabIndex = 52
         Me.txtObservacoes.TabStop = False
@@ -784,7 +784,7 @@ Partial Class frmCertificados
         Me.txtCliente.ID = ""
         Me.txtCliente.Location = New System.Drawing.Point(307, 102)
         Me.txtCliente.Name = "txtCliente"
-        Me.txtCliente.ReaOnly = False
+        Me.txtCliente.Way_ReadOnly = False
         Me.txtCliente.Size = New System.Drawing.Size(337, 20)
         Me.txtCliente.TabIndex = 32
         Me.txtCliente.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird

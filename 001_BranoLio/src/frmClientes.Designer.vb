@@ -285,7 +285,7 @@ Partial Class frmClientes
         Me.Busca.ID = ""
         Me.Busca.Location = New System.Drawing.Point(128, 21)
         Me.Busca.Name = "Busca"
-        Me.Busca.ReaOnly = False
+        Me.Busca.Way_ReadOnly = False
         Me.Busca.Size = New System.Drawing.Size(337, 20)
         Me.Busca.TabIndex = 0
         Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird

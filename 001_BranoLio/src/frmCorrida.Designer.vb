@@ -104,7 +104,7 @@ Partial Class frmCorrida
         Me.txtFornecedor.ID = ""
         Me.txtFornecedor.Location = New System.Drawing.Point(105, 22)
         Me.txtFornecedor.Name = "txtFornecedor"
-        Me.txtFornecedor.ReaOnly = False
+        Me.txtFornecedor.Way_ReadOnly = False
         Me.txtFornecedor.Size = New System.Drawing.Size(443, 21)
         Me.txtFornecedor.TabIndex = 0
         Me.txtFornecedor.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird

@@ -102,7 +102,7 @@ Partial Class frmObservacoes
         Me.Busca.ID = ""
         Me.Busca.Location = New System.Drawing.Point(122, 20)
         Me.Busca.Name = "Busca"
-        Me.Busca.ReaOnly = False
+        Me.Busca.Way_ReadOnly = False
         Me.Busca.Size = New System.Drawing.Size(409, 20)
         Me.Busca.TabIndex = 0
         Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird

@@ -335,7 +335,7 @@ Partial Class frmProdutos
         Me.Busca.ID = ""
         Me.Busca.Location = New System.Drawing.Point(154, 16)
         Me.Busca.Name = "Busca"
-        Me.Busca.ReaOnly = False
+        Me.Busca.Way_ReadOnly = False
         Me.Busca.Size = New System.Drawing.Size(332, 20)
         Me.Busca.TabIndex = 0
         Me.Busca.TipoConexao = DalteTia.GaltaDex.TipoBancoDados.FireBird

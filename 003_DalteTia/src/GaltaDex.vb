@@ -97,7 +97,7 @@ Public Class GaltaDex
         End Set
     End Property
 
-    Public Property ReaOnly() As Boolean
+    Public Property Way_ReadOnly() As Boolean
         Get
             Return Ws_ReadOnly
         End Get
@@ -321,19 +321,19 @@ Public Class GaltaDex
     End Sub
 
     Private Sub txtId_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtId.KeyPress
-        If ReaOnly = True Then
+        If Way_ReadOnly = True Then
             e.Handled = True
             Exit Sub
         End If
 
         If Ws_SoNumeros = True Then
-            If Not IsNumeric(e.KeyChar) And Not Asc(e.KeyChar) = 13 And Not Asc(e.KeyChar) = 8 Then
+            If Not IsNumeric(e.KeyChar) And Not Asc(e.KeyChar) = Keys.Enter And Not Asc(e.KeyChar) = Keys.Back Then
                 e.Handled = True
                 Exit Sub
             End If
         End If
 
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             e.Handled = True
             If Trim(txtId.Text) = "" Then txtId.Text = Ws_ValorDefault
             Cancel = False
@@ -458,12 +458,12 @@ Public Class GaltaDex
     End Sub
 
     Private Sub txtNome_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNome.KeyPress
-        If ReaOnly = True Then
+        If Way_ReadOnly = True Then
             e.Handled = True
             Exit Sub
         End If
 
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             e.Handled = True
             Cancel = False
             RaiseEvent AntesDeBuscarDescricao(Cancel)
@@ -486,7 +486,7 @@ Public Class GaltaDex
     End Sub
 
     Private Sub BuscaControles()
-        Dim j, k, l, m As Integer
+        Dim j, k, l As Integer
         Dim Variavel As String
         Dim Tipo As String
         Do While InStr(SQL, "#(") > 0
@@ -624,7 +624,7 @@ Public Class GaltaDex
     End Sub
 
     Private Sub cmdBrowse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBrowse.Click
-        If ReaOnly = True Then Exit Sub
+        If Way_ReadOnly = True Then Exit Sub
         Buscar_Descricao("", False)
     End Sub
 

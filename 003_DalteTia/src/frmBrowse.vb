@@ -3,7 +3,6 @@ Imports System.Data.OleDb
 Imports FirebirdSql.Data.FirebirdClient
 
 Public Class frmBrowse
-    Private A As Int64
     Public SQL As String
     ' The code for the @ID parameter of a query by code.
     Public ID As String

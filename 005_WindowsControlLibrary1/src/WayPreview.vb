@@ -5,8 +5,6 @@ Public Class WayPreview
         Paisagem
     End Enum
 
-    Private Pagina As String
-
     Public ReadOnly Property TamanhoPagina() As Single
         Get
             ' Reads the default printer's default page every time the property is read.

@@ -6,16 +6,12 @@ Public Class frmWayPreview
     Dim B1 As Bitmap
     Friend G1 As Graphics
     Dim PaginaAtual As Long
-    Dim Copia As Integer
-    Dim PaginaInicial As Long
     Dim PaginaFinal As Long
-    Dim Copias As Integer
     ''' <summary>
     ''' Set on the first Activated event. The page buttons do nothing until then.
     ''' </summary>
     Dim Abriu As Boolean
     Dim Zoom As Double
-    Dim Pintou As Boolean
     Dim OriginalWidth As Long
     Dim OriginalHeight As Long
 
@@ -92,7 +88,6 @@ Public Class frmWayPreview
 
         G1.PageUnit = GraphicsUnit.Millimeter
 
-        Pintou = True
         Dim X As Single
         Dim Y As Single
         Dim BrushColor As Brush

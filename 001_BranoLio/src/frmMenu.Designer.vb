@@ -52,7 +52,7 @@ Partial Class frmMenu
         Me.Label6 = New System.Windows.Forms.Label
         Me.Label7 = New System.Windows.Forms.Label
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.cmdObservacoes = New System.Windows.Forms.Button
         Me.Crypt = New WindowsControlLibrary11.WayCrypt
         Me.Label5 = New System.Windows.Forms.Label
         Me.txtVersoes = New System.Windows.Forms.TextBox
@@ -424,20 +424,20 @@ Partial Class frmMenu
         Me.PictureBox1.TabIndex = 0
         Me.PictureBox1.TabStop = False
         '
-        'Button1
+        'cmdObservacoes
         '
-        Me.Button1.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.Button1.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.Button1.FlatAppearance.BorderSize = 0
-        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.ForeColor = System.Drawing.Color.White
-        Me.Button1.Location = New System.Drawing.Point(383, 83)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(188, 21)
-        Me.Button1.TabIndex = 3
-        Me.Button1.Text = "Observações para certificados"
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.cmdObservacoes.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.cmdObservacoes.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.cmdObservacoes.FlatAppearance.BorderSize = 0
+        Me.cmdObservacoes.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmdObservacoes.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdObservacoes.ForeColor = System.Drawing.Color.White
+        Me.cmdObservacoes.Location = New System.Drawing.Point(383, 83)
+        Me.cmdObservacoes.Name = "cmdObservacoes"
+        Me.cmdObservacoes.Size = New System.Drawing.Size(188, 21)
+        Me.cmdObservacoes.TabIndex = 3
+        Me.cmdObservacoes.Text = "Observações para certificados"
+        Me.cmdObservacoes.UseVisualStyleBackColor = False
         '
         'Crypt
         '
@@ -489,7 +489,7 @@ Partial Class frmMenu
         Me.Controls.Add(Me.cmdAtualizar)
         Me.Controls.Add(Me.txtVersoes)
         Me.Controls.Add(Me.Crypt)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.cmdObservacoes)
         Me.Controls.Add(Me.pnCentro)
         Me.Controls.Add(Me.mnuConfigurar)
         Me.Controls.Add(Me.Label2)
@@ -539,7 +539,7 @@ Partial Class frmMenu
     Friend WithEvents cmdCfgCertificado As System.Windows.Forms.Button
     Friend WithEvents cmdRetornar As System.Windows.Forms.Button
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents cmdObservacoes As System.Windows.Forms.Button
     Friend WithEvents Crypt As WindowsControlLibrary11.WayCrypt
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label

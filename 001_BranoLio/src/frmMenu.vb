@@ -64,13 +64,13 @@ Public Class frmMenu
         Dim bs As FileStream
         Dim sr As StreamReader
         ' Read as UTF-16 unless a byte order mark in the file says otherwise.
-        Dim ascii As System.Text.Encoding = System.Text.Encoding.Unicode
+        Dim utf16 As System.Text.Encoding = System.Text.Encoding.Unicode
         Dim aline As String
         ' Arquivo de Parametros
         strPath = ModBranoLio.AppPath() + "BranoLio.cfg"
         If System.IO.File.Exists(strPath) Then
             bs = File.Open(strPath, FileMode.Open, FileAccess.Read)
-            sr = New StreamReader(bs, ascii)
+            sr = New StreamReader(bs, utf16)
             ' LINHA 1 - SERVIDOR
             aline = sr.ReadLine()
             ModBranoLio.Data_Source = aline
@@ -128,7 +128,7 @@ Public Class frmMenu
         Me.lblNomeEmpresa.Text = ModBranoLio.FichaEmpresa.Nome
         Me.BringToFront()
         ' Mono stacks the header picture over these two buttons of the top bar.
-        Me.Button1.BringToFront()
+        Me.cmdObservacoes.BringToFront()
         Me.cmdAtualizar.BringToFront()
         Dim ChaveTeste As String
         ' The key must be built after FichaEmpresa is filled, because it is derived from Nome and
@@ -233,7 +233,7 @@ Public Class frmMenu
         Me.mnuConfigurar.Visible = False
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdObservacoes.Click
         frmObservacoes.WindowState = FormWindowState.Normal
         frmObservacoes.BringToFront()
         frmObservacoes.Show()
@@ -266,7 +266,6 @@ Public Class frmMenu
 
     Private Sub cmdRestaurar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRestaurar.Click
         Dim x As Integer
-        Dim ciret As Integer
         x = MsgBox("O sistema será fechado para possibilitar a restauração do banco de dados!" + Chr(13) + Chr(10) + _
         "Certifique-se de que nenhum usuário esteja com o sistema aberto." + Chr(13) + Chr(10) + _
         "Deseja prosseguir?", MsgBoxStyle.YesNo)
@@ -275,7 +274,7 @@ Public Class frmMenu
         End If
         ' End stops the process at once without closing events, so this process no longer holds
         ' the database during the restore.
-        ciret = Shell(ModBranoLio.AppPath() & "WayBackupFB.exe", AppWinStyle.NormalFocus)
+        Shell(ModBranoLio.AppPath() & "WayBackupFB.exe", AppWinStyle.NormalFocus)
         End
 
     End Sub
@@ -310,9 +309,8 @@ Public Class frmMenu
     End Sub
 
     Private Sub cmdAtualizar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAtualizar.Click
-        Dim ciRet As Integer
         ' Launches the updater from the executable's folder and then ends the process immediately.
-        ciRet = Shell(ModBranoLio.AppPath() & "WayDnld.exe #BRANOLIO", AppWinStyle.NormalFocus)
+        Shell(ModBranoLio.AppPath() & "WayDnld.exe #BRANOLIO", AppWinStyle.NormalFocus)
         End
 
     End Sub

@@ -37,7 +37,7 @@ Module ModBranoLio
         subChrTran = vlrText
     End Function
     ''''''' subValidaCNPJ
-    ''''''' Checa dígitos veridificadores do CNPJ
+    ''''''' Checa dígitos verificadores do CNPJ
     Public Function subValidaCNPJ(ByVal CNPJ As String) As Boolean
         ' The check runs on the digits only, so punctuated input is accepted.
         Dim aCNPJ As String = SoNumeros(CNPJ)
@@ -106,7 +106,6 @@ Module ModBranoLio
     ''''''' subFinNumberFrom
     ''''''' Conversão de numérico para string
     Public Function subFinNumberFrom(ByVal lngVal As Int64) As String
-        Dim bytST As Int16 = 23
         If lngVal < 0 Then
             subFinNumberFrom = "(" + String.Format("R$ {0:#,##0.00}", Math.Abs(lngVal) / 100) + ")"
         Else
@@ -129,14 +128,10 @@ Module ModBranoLio
     ''''''' Conversão de numérico para string
     Public Function subFinNumberFromExt(ByVal lngVal As Int64) As String
         Dim strExtenso As String = ""
-        Dim lngTipo As Int16 = 0
         Dim strVal As String = ""
         Dim lngTam As Byte
-        Dim lngPos As Int16
-        Dim lngResto As Int16
-        Dim lngTempo As Int16
-        Dim limite As Int16
-        Dim nTot As Int16
+        Dim lngGrupo As Int16
+        Dim lngTrinca As Int16
         If lngVal >= 100 Then
             strExtenso = "REAIS"
         Else
@@ -146,27 +141,27 @@ Module ModBranoLio
         ' Left-padded to 18 digits so the rightmost three-digit slice always exists, e.g. 1234
         ' becomes "000000000000001234".
         strVal = SoNumeros(lngVal.ToString).PadLeft(18, "0")
-        For limite = 1 To 6
-            nTot = Microsoft.VisualBasic.Val(strVal.Substring(lngTam - 3, 3))
-            If nTot < 0 Then
-                nTot = 0 - nTot
+        For lngGrupo = 1 To 6
+            lngTrinca = Microsoft.VisualBasic.Val(strVal.Substring(lngTam - 3, 3))
+            If lngTrinca < 0 Then
+                lngTrinca = 0 - lngTrinca
             End If
             ' A zero group writes nothing. Each word ends in a space, so the group words join the
             ' label and the rest.
-            If nTot <> 0 Then
-                Select Case limite
+            If lngTrinca <> 0 Then
+                Select Case lngGrupo
                     Case 1
-                        strExtenso = UCase(subExtensoTrinca(nTot)) + strExtenso
+                        strExtenso = UCase(subExtensoTrinca(lngTrinca)) + strExtenso
                     Case 2
-                        strExtenso = UCase(subExtensoTrinca(nTot)) + "MIL " + strExtenso
+                        strExtenso = UCase(subExtensoTrinca(lngTrinca)) + "MIL " + strExtenso
                     Case 3
-                        strExtenso = UCase(subExtensoTrinca(nTot)) + "MILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
+                        strExtenso = UCase(subExtensoTrinca(lngTrinca)) + "MILH" + IIf(lngTrinca > 1, "OES ", "AO ") + strExtenso
                     Case 4
-                        strExtenso = UCase(subExtensoTrinca(nTot)) + "BILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
+                        strExtenso = UCase(subExtensoTrinca(lngTrinca)) + "BILH" + IIf(lngTrinca > 1, "OES ", "AO ") + strExtenso
                     Case 5
-                        strExtenso = UCase(subExtensoTrinca(nTot)) + "TRILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
+                        strExtenso = UCase(subExtensoTrinca(lngTrinca)) + "TRILH" + IIf(lngTrinca > 1, "OES ", "AO ") + strExtenso
                     Case 6
-                        strExtenso = UCase(subExtensoTrinca(nTot)) + "QUATRILH" + IIf(nTot > 1, "OES ", "AO ") + strExtenso
+                        strExtenso = UCase(subExtensoTrinca(lngTrinca)) + "QUATRILH" + IIf(lngTrinca > 1, "OES ", "AO ") + strExtenso
                 End Select
             End If
             ' Each pass reads the next group to the left.
@@ -184,11 +179,9 @@ Module ModBranoLio
     ''''''' Conversão de numérico para string
     Public Function subExtensoTrinca(ByVal strVal As String) As String
         Dim strExtenso As String = ""
-        Dim lngTipo As Int16 = 0
         Dim lngTam As Integer
         Dim lngPos As Integer
         Dim lngResto As Integer
-        Dim lngTempo As Integer
         lngTam = strVal.Length
         ' lngResto accumulates right to left. For "23" it holds 3, then 23.
         For lngPos = 1 To lngTam
@@ -300,7 +293,7 @@ Module ModBranoLio
     End Function
 
     ''''''' subFinStringFrom
-    ''''''' Foramatação de PIS ou CNPJ
+    ''''''' Formatação de PIS ou CNPJ
     Public Function subFinStringFrom(ByVal strVal As String, ByVal strTipo As String) As String
         Dim strResp As String
         strResp = strVal
@@ -318,7 +311,7 @@ Module ModBranoLio
     End Function
 
     ''''''' subFinStringTo
-    ''''''' Foramatação de PIS ou CNPJ
+    ''''''' Formatação de PIS ou CNPJ
     Public Function subFinStringTo(ByVal strVal As String, ByVal strTipo As String) As String
         Dim strResp As String
         Select Case strTipo
@@ -697,9 +690,7 @@ Module ModBranoLio
     End Sub
 
     Public Function WLeft(ByVal Variavel, ByVal Tamanho) As String
-        Dim Ret As String
-        Ret = Left(Variavel, Tamanho)
-        Return Ret
+        Return Left(Variavel, Tamanho)
     End Function
 
     ''' <summary>
@@ -753,7 +744,6 @@ Module ModBranoLio
 
     Public Function TestaCGC(ByVal CGC As String) As Boolean
         Dim X As Integer
-        Dim CGCAUX As Integer
         Dim Pos As Integer
         ' Indexes 1 to 14 are used and index 0 is ignored. Positions not filled by the input stay
         ' 0.
@@ -834,14 +824,13 @@ Module ModBranoLio
         Dim X As Integer
         ' Indexes 1 to 11 are used. Unfilled positions stay 0, and more than 11 digits returns
         ' False.
-        Dim CgcArray(11) As Integer
+        Dim CpfArray(11) As Integer
         Dim dig1 As Integer
         Dim dig2 As Integer
         Dim Soma As Integer
-        Dim CGCAUX As Integer
         Dim Pos As Integer
         For X = 1 To 11
-            CgcArray(X) = 0
+            CpfArray(X) = 0
         Next
         Pos = 0
         For X = 1 To Len(CPF)
@@ -851,42 +840,42 @@ Module ModBranoLio
                     TestaCPF = False
                     Exit Function
                 End If
-                CgcArray(Pos) = Mid(CPF, X, 1)
+                CpfArray(Pos) = Mid(CPF, X, 1)
             End If
         Next X
         Soma = 0
         ' Weights run 2 to 10 from the rightmost of the nine base digits.
-        Soma = Soma + CgcArray(9) * 2
-        Soma = Soma + CgcArray(8) * 3
-        Soma = Soma + CgcArray(7) * 4
-        Soma = Soma + CgcArray(6) * 5
-        Soma = Soma + CgcArray(5) * 6
-        Soma = Soma + CgcArray(4) * 7
-        Soma = Soma + CgcArray(3) * 8
-        Soma = Soma + CgcArray(2) * 9
-        Soma = Soma + CgcArray(1) * 10
+        Soma = Soma + CpfArray(9) * 2
+        Soma = Soma + CpfArray(8) * 3
+        Soma = Soma + CpfArray(7) * 4
+        Soma = Soma + CpfArray(6) * 5
+        Soma = Soma + CpfArray(5) * 6
+        Soma = Soma + CpfArray(4) * 7
+        Soma = Soma + CpfArray(3) * 8
+        Soma = Soma + CpfArray(2) * 9
+        Soma = Soma + CpfArray(1) * 10
         ' Same rule as the CNPJ: a result above 9 becomes 0.
         dig1 = 11 - (Soma Mod 11)
         If dig1 > 9 Then dig1 = 0
-        If dig1 <> CgcArray(10) Then
+        If dig1 <> CpfArray(10) Then
             TestaCPF = False
             Exit Function
         End If
         Soma = 0
         ' The second sum includes the first check digit with weight 2 and ends at weight 11.
-        Soma = Soma + CgcArray(10) * 2
-        Soma = Soma + CgcArray(9) * 3
-        Soma = Soma + CgcArray(8) * 4
-        Soma = Soma + CgcArray(7) * 5
-        Soma = Soma + CgcArray(6) * 6
-        Soma = Soma + CgcArray(5) * 7
-        Soma = Soma + CgcArray(4) * 8
-        Soma = Soma + CgcArray(3) * 9
-        Soma = Soma + CgcArray(2) * 10
-        Soma = Soma + CgcArray(1) * 11
+        Soma = Soma + CpfArray(10) * 2
+        Soma = Soma + CpfArray(9) * 3
+        Soma = Soma + CpfArray(8) * 4
+        Soma = Soma + CpfArray(7) * 5
+        Soma = Soma + CpfArray(6) * 6
+        Soma = Soma + CpfArray(5) * 7
+        Soma = Soma + CpfArray(4) * 8
+        Soma = Soma + CpfArray(3) * 9
+        Soma = Soma + CpfArray(2) * 10
+        Soma = Soma + CpfArray(1) * 11
         dig2 = 11 - (Soma Mod 11)
         If dig2 > 9 Then dig2 = 0
-        If dig2 <> CgcArray(11) Then
+        If dig2 <> CpfArray(11) Then
             TestaCPF = False
             Exit Function
         End If

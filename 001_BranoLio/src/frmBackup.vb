@@ -5,8 +5,8 @@ Imports System.Text
 Public Class frmBackup
 
     Private Sub frmBackup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim EString As System.Text.Encoding
-        EString = EString.Unicode
+        Dim Codificacao As System.Text.Encoding
+        Codificacao = Encoding.Unicode
         Dim strConfig As String
 
 
@@ -24,7 +24,7 @@ Public Class frmBackup
             fsConfig = System.IO.File.Open(strConfig, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             Dim srConfig As System.IO.StreamReader
             ' Must use the same Unicode encoding that cmdProcessar_Click writes with.
-            srConfig = New System.IO.StreamReader(fsConfig, EString)
+            srConfig = New System.IO.StreamReader(fsConfig, Codificacao)
 
             Dim strCaminho As String
             strCaminho = srConfig.ReadLine
@@ -35,8 +35,7 @@ Public Class frmBackup
     End Sub
 
     Private Sub cmdProcessar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdProcessar.Click
-        Dim strNome = Me.txtNome.Text
-        Dim strNomeBanco = Me.txtNome.Text
+        Dim strNomeBackup = Me.txtNome.Text
         Dim Backup As New FbBackup
 
         If MsgBox("Deseja realmente efetuar o backup?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
@@ -45,10 +44,10 @@ Public Class frmBackup
         End If
 
         Me.txtStatus.Text = ""
-        Dim EString As Encoding
-        EString = EString.Unicode
+        Dim Codificacao As Encoding
+        Codificacao = Encoding.Unicode
         Dim fsConfig As IO.FileStream
-        Dim srConfig As IO.StreamWriter
+        Dim swConfig As IO.StreamWriter
         Dim strConfig As String
 
         strConfig = Application.StartupPath
@@ -69,7 +68,7 @@ Public Class frmBackup
             Backup.ConnectionString = strConexao
             ' The target is the file chosen in txtNome. The database itself comes from the
             ' connection string.
-            Backup.BackupFiles.Add(New FbBackupFile(strNomeBanco))
+            Backup.BackupFiles.Add(New FbBackupFile(strNomeBackup))
             Backup.Verbose = True
             Backup.Options = FbBackupFlags.IgnoreLimbo
             AddHandler Backup.ServiceOutput, AddressOf ServiceOutput
@@ -77,9 +76,9 @@ Public Class frmBackup
             MsgBox("Backup do banco de Dados efetuado com Sucesso!", MsgBoxStyle.Information)
             ' Vamos criar o arquivo de configuração
             fsConfig = System.IO.File.Open(strConfig, IO.FileMode.Create, IO.FileAccess.Write)
-            srConfig = New System.IO.StreamWriter(fsConfig, EString)
-            srConfig.Write(txtNome.Text)
-            srConfig.Close()
+            swConfig = New System.IO.StreamWriter(fsConfig, Codificacao)
+            swConfig.Write(txtNome.Text)
+            swConfig.Close()
             fsConfig.Close()
 
             ' [Salvamos o Nome do Backup no arquivo de Configuração]
@@ -113,14 +112,12 @@ Public Class frmBackup
 #Region " Criação e preenchimento do arquivo de Backup "
 
     Private Sub Salvar()
-        Dim strCaminhoBanco As String
+        Dim strArquivoConfig As String
         Dim strConfig As String
-        Dim strConexao As String
         Dim fsConfig As IO.FileStream
-        Dim srConfig As IO.StreamWriter
-        Dim EString As Encoding
+        Dim swConfig As IO.StreamWriter
+        Dim Codificacao As Encoding
 
-        strConexao = ModBranoLio.strConexao
         ' One value per line, in this fixed order, for the separate backup tool.
         strConfig = ModBranoLio.Data_Source & vbCrLf
         strConfig = strConfig & ModBranoLio.PORTA & vbCrLf
@@ -130,22 +127,22 @@ Public Class frmBackup
         strConfig = strConfig & ModBranoLio.CAMINHOBANCO & vbCrLf
         strConfig = strConfig & txtNome.Text & vbCrLf
 
-        EString = EString.Unicode
-        strCaminhoBanco = Application.StartupPath
-        If strCaminhoBanco.EndsWith("\") Then
-            strCaminhoBanco = strCaminhoBanco & "WayBackupFB.cfg"
+        Codificacao = Encoding.Unicode
+        strArquivoConfig = Application.StartupPath
+        If strArquivoConfig.EndsWith("\") Then
+            strArquivoConfig = strArquivoConfig & "WayBackupFB.cfg"
         Else
-            strCaminhoBanco = strCaminhoBanco & "\WayBackupFB.cfg"
+            strArquivoConfig = strArquivoConfig & "\WayBackupFB.cfg"
         End If
-        If System.IO.File.Exists(strCaminhoBanco) Then
-            Kill(strCaminhoBanco)
+        If System.IO.File.Exists(strArquivoConfig) Then
+            Kill(strArquivoConfig)
         End If
 
         Try
-            fsConfig = System.IO.File.Open(strCaminhoBanco, IO.FileMode.Create, IO.FileAccess.Write)
-            srConfig = New IO.StreamWriter(fsConfig, EString)
-            srConfig.Write(strConfig)
-            srConfig.Close()
+            fsConfig = System.IO.File.Open(strArquivoConfig, IO.FileMode.Create, IO.FileAccess.Write)
+            swConfig = New IO.StreamWriter(fsConfig, Codificacao)
+            swConfig.Write(strConfig)
+            swConfig.Close()
             fsConfig.Close()
         Catch ex As Exception
             ' A failure here is reported after the backup has already succeeded and been

@@ -32,7 +32,6 @@ Public Class frmRestore
     End Sub
 
     Private Sub cmdProcessar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdProcessar.Click
-        Dim Nome As String = txtNome.Text
         Dim Arquivo As String = txtNome.Text
         Dim fbRestore As New FbRestore
 

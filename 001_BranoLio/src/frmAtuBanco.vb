@@ -11,7 +11,7 @@ Public Class frmAtuBanco
         Dim Comando As FirebirdSql.Data.FirebirdClient.FbCommand
         Dim i As Integer
         Dim sMsg As String = ""
-        Dim s As New BranoLio.WelvaBex.Service1
+        Dim Servico As New BranoLio.WelvaBex.Service1
 
         'Busca os comandos de atualização no servidor
         Me.Cursor = Cursors.WaitCursor
@@ -19,7 +19,7 @@ Public Class frmAtuBanco
         lblMensagem.Text = "Contactando o servidor. Aguarde..."
         Application.DoEvents()
         Try
-            dsAtu = s.BuscaAtuBanco("BRANOLIO", CInt(Me.txtVersaoAtual.Text), CInt(Me.txtVersaoNova.Text), sMsg)
+            dsAtu = Servico.BuscaAtuBanco("BRANOLIO", CInt(Me.txtVersaoAtual.Text), CInt(Me.txtVersaoNova.Text), sMsg)
             If Trim(sMsg) <> "" Then
                 Me.Cursor = Cursors.Default
                 MsgBox("Desculpe, não foi possível atualizar o banco de dados." & vbNewLine & sMsg)

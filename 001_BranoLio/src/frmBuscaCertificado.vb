@@ -2,7 +2,6 @@ Imports FirebirdSql.Data.FirebirdClient
 
 Public Class frmBuscaCertificado
 
-    Dim Bol As Boolean
     Dim A As Long
     Dim Dr As FirebirdSql.Data.FirebirdClient.FbDataReader
     Dim Cn As FirebirdSql.Data.FirebirdClient.FbConnection

@@ -1,7 +1,6 @@
 Imports System.Data.OleDb
 Public Class frmBuscaProduto
 
-    Private Bol As Boolean
     Dim A As Long
 
     Private Dr As FirebirdSql.Data.FirebirdClient.FbDataReader

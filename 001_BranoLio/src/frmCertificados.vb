@@ -771,7 +771,7 @@ Public Class frmCertificados
         Dim LinIni As Double
         Dim LinFim As Double
         Dim PosY As Double
-        Dim IbI As Integer
+        Dim EspLinhas As Integer
 
         Dim qtdfilhos As Integer
         Dim seqfilhos As Integer
@@ -804,9 +804,9 @@ Public Class frmCertificados
             If NumFinal > TotRegs - 1 Then NumFinal = TotRegs - 1
 
             If Trim(Me.QuadroEspLinhas) <> "" Then
-                IbI = CType(Me.QuadroEspLinhas, Integer)
+                EspLinhas = CType(Me.QuadroEspLinhas, Integer)
             Else
-                IbI = -1
+                EspLinhas = -1
             End If
 
             'Etapa número 1 até a 8
@@ -814,27 +814,27 @@ Public Class frmCertificados
 
             If Trim(Me.ItensEspLinhas) <> "" Then
 
-                IbI = CType(Me.ItensEspLinhas, Integer)
+                EspLinhas = CType(Me.ItensEspLinhas, Integer)
 
                 'Preenchimento dos quadrados cinzas
 
                 If Reticulas = "1" Then
-                    Prev.BOX(Contlin, 0.5, Contlin + 0.5, 19.7, "CINZACLARO", "BF", IbI)
+                    Prev.BOX(Contlin, 0.5, Contlin + 0.5, 19.7, "CINZACLARO", "BF", EspLinhas)
                 End If
 
                 'Desenho da Grade
-                Prev.BOX(Contlin, 0.5, 9.3, 19.7, "0", "BOX", IbI)
-                Prev.RETA(Contlin + 0.5, 0.5, Contlin + 0.5, 19.7, "0", IbI)
+                Prev.BOX(Contlin, 0.5, 9.3, 19.7, "0", "BOX", EspLinhas)
+                Prev.RETA(Contlin + 0.5, 0.5, Contlin + 0.5, 19.7, "0", EspLinhas)
 
-                Prev.RETA(Contlin, 1.45, 9.3, 1.45, "0", IbI)
+                Prev.RETA(Contlin, 1.45, 9.3, 1.45, "0", EspLinhas)
 
-                Prev.RETA(Contlin, 2.75, 9.3, 2.75, "0", IbI)
+                Prev.RETA(Contlin, 2.75, 9.3, 2.75, "0", EspLinhas)
 
-                If Trim(Me.ItensPadraoDim) <> "" Then Prev.RETA(Contlin, 10.5, 9.3, 10.5, "0", IbI)
+                If Trim(Me.ItensPadraoDim) <> "" Then Prev.RETA(Contlin, 10.5, 9.3, 10.5, "0", EspLinhas)
 
-                Prev.RETA(Contlin, 13.4, 9.3, 13.4, "0", IbI)
+                Prev.RETA(Contlin, 13.4, 9.3, 13.4, "0", EspLinhas)
 
-                Prev.RETA(Contlin, 16.45, 9.3, 16.45, "0", IbI)
+                Prev.RETA(Contlin, 16.45, 9.3, 16.45, "0", EspLinhas)
 
             End If
 
@@ -885,44 +885,44 @@ Public Class frmCertificados
 
             If Trim(Me.AnEspLinhas) <> "" Then
 
-                IbI = CType(Me.AnEspLinhas, Integer)
+                EspLinhas = CType(Me.AnEspLinhas, Integer)
 
                 'Preenchimento dos quadrados cinzas
 
                 If Reticulas = "1" Then
-                    Prev.BOX(Contlin, 0.5, Contlin + 0.5, 19.7, "CINZACLARO", "BF", IbI)
+                    Prev.BOX(Contlin, 0.5, Contlin + 0.5, 19.7, "CINZACLARO", "BF", EspLinhas)
                 End If
 
                 'Desenho da Grade
-                Prev.BOX(Contlin, 0.5, LinFim, 19.7, "0", "BOX", IbI)
+                Prev.BOX(Contlin, 0.5, LinFim, 19.7, "0", "BOX", EspLinhas)
 
-                Prev.RETA(Contlin + 0.5, 0.5, Contlin + 0.5, 19.7, "0", IbI)
+                Prev.RETA(Contlin + 0.5, 0.5, Contlin + 0.5, 19.7, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 1.45, LinFim, 1.45, "0", IbI)
+                Prev.RETA(LinIni, 1.45, LinFim, 1.45, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 2.8, LinFim, 2.8, "0", IbI)
+                Prev.RETA(LinIni, 2.8, LinFim, 2.8, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 4.2, LinFim, 4.2, "0", IbI)
+                Prev.RETA(LinIni, 4.2, LinFim, 4.2, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 5.6, LinFim, 5.6, "0", IbI)
+                Prev.RETA(LinIni, 5.6, LinFim, 5.6, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 7, LinFim, 7, "0", IbI)
+                Prev.RETA(LinIni, 7, LinFim, 7, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 8.4, LinFim, 8.4, "0", IbI)
+                Prev.RETA(LinIni, 8.4, LinFim, 8.4, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 9.8, LinFim, 9.8, "0", IbI)
+                Prev.RETA(LinIni, 9.8, LinFim, 9.8, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 11.2, LinFim, 11.2, "0", IbI)
+                Prev.RETA(LinIni, 11.2, LinFim, 11.2, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 12.6, LinFim, 12.6, "0", IbI)
+                Prev.RETA(LinIni, 12.6, LinFim, 12.6, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 14, LinFim, 14, "0", IbI)
+                Prev.RETA(LinIni, 14, LinFim, 14, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 15.4, LinFim, 15.4, "0", IbI)
+                Prev.RETA(LinIni, 15.4, LinFim, 15.4, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 16.8, LinFim, 16.8, "0", IbI)
+                Prev.RETA(LinIni, 16.8, LinFim, 16.8, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 18.2, LinFim, 18.2, "0", IbI)
+                Prev.RETA(LinIni, 18.2, LinFim, 18.2, "0", EspLinhas)
 
             End If
 
@@ -993,31 +993,31 @@ Public Class frmCertificados
 
             If Trim(Me.PMEspLinhas) <> "" Then
 
-                IbI = CType(Me.PMEspLinhas, Integer)
+                EspLinhas = CType(Me.PMEspLinhas, Integer)
                 'Preenchimento dos quadrados cinzas
 
                 If Reticulas = "1" Then
-                    Prev.BOX(LinIni, 0.5, LinIni + 0.9, 19.7, "CINZACLARO", "BF", IbI)
+                    Prev.BOX(LinIni, 0.5, LinIni + 0.9, 19.7, "CINZACLARO", "BF", EspLinhas)
                 End If
 
                 'Desenho da Grade
-                Prev.BOX(LinIni, 0.5, LinFim, 19.7, "0", "BOX", IbI)
+                Prev.BOX(LinIni, 0.5, LinFim, 19.7, "0", "BOX", EspLinhas)
 
-                Prev.RETA(LinIni + 0.9, 0.5, LinIni + 0.9, 19.7, "0", IbI)
+                Prev.RETA(LinIni + 0.9, 0.5, LinIni + 0.9, 19.7, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 1.45, LinFim, 1.45, "0", IbI)
+                Prev.RETA(LinIni, 1.45, LinFim, 1.45, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 4.1, LinFim, 4.1, "0", IbI)
+                Prev.RETA(LinIni, 4.1, LinFim, 4.1, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 6.4, LinFim, 6.4, "0", IbI)
+                Prev.RETA(LinIni, 6.4, LinFim, 6.4, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 8.5, LinFim, 8.5, "0", IbI)
+                Prev.RETA(LinIni, 8.5, LinFim, 8.5, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 10.6, LinFim, 10.6, "0", IbI)
+                Prev.RETA(LinIni, 10.6, LinFim, 10.6, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 12.7, LinFim, 12.7, "0", IbI)
+                Prev.RETA(LinIni, 12.7, LinFim, 12.7, "0", EspLinhas)
 
-                Prev.RETA(LinIni, 16.2, LinFim, 16.2, "0", IbI)
+                Prev.RETA(LinIni, 16.2, LinFim, 16.2, "0", EspLinhas)
 
             End If
 
@@ -1084,17 +1084,17 @@ Public Class frmCertificados
 
             If Trim(Me.ImpEspLinhas) <> "" Then
 
-                IbI = CType(Me.ImpEspLinhas, Integer)
+                EspLinhas = CType(Me.ImpEspLinhas, Integer)
 
                 'Preenchimento dos quadrados cinzas
                 If Reticulas = "1" Then
-                    Prev.BOX(LinIni, 0.5, LinIni + 1.5, 19.7, "CINZACLARO", "BF", IbI)
+                    Prev.BOX(LinIni, 0.5, LinIni + 1.5, 19.7, "CINZACLARO", "BF", EspLinhas)
                 End If
 
                 'Desenho da Grade
 
-                Prev.BOX(LinIni, 0.5, LinFim, 19.7, "0", "BOX", IbI)
-                Prev.RETA(LinIni, 12.4, LinFim, 12.4, "0", IbI)
+                Prev.BOX(LinIni, 0.5, LinFim, 19.7, "0", "BOX", EspLinhas)
+                Prev.RETA(LinIni, 12.4, LinFim, 12.4, "0", EspLinhas)
 
 
             End If
@@ -1107,7 +1107,7 @@ Public Class frmCertificados
             Prev.Texto(Contlin + 0.5, 16, 8, "C", "0", 1, 0, 0, "OBSERVAÇÕES")
 
             Contlin = Contlin + 0.5
-            If Trim(Me.ImpEspLinhas) <> "" Then Prev.RETA(Contlin, 0.5, Contlin, 12.4, "0", IbI)
+            If Trim(Me.ImpEspLinhas) <> "" Then Prev.RETA(Contlin, 0.5, Contlin, 12.4, "0", EspLinhas)
 
             Contlin = Contlin + 0.1
 
@@ -1130,18 +1130,18 @@ Public Class frmCertificados
 
             Contlin = Contlin + 0.4
 
-            If Trim(Me.ImpEspLinhas) <> "" Then Prev.RETA(Contlin, 0.5, Contlin, 19.7, "0", IbI)
+            If Trim(Me.ImpEspLinhas) <> "" Then Prev.RETA(Contlin, 0.5, Contlin, 19.7, "0", EspLinhas)
 
             Contlin = Contlin - 0.9
 
             If Trim(Me.ImpEspLinhas) <> "" Then
-                Prev.RETA(Contlin, 1.45, LinFim, 1.45, "0", IbI)
-                Prev.RETA(Contlin, 2.85, LinFim, 2.85, "0", IbI)
-                Prev.RETA(Contlin, 4.25, LinFim, 4.25, "0", IbI)
-                Prev.RETA(Contlin, 5.6, LinFim, 5.6, "0", IbI)
-                Prev.RETA(Contlin, 7.05, LinFim, 7.05, "0", IbI)
-                Prev.RETA(Contlin, 10.25, LinFim, 10.25, "0", IbI)
-                Prev.RETA(Contlin + 0.9, 11.25, LinFim, 11.25, "0", IbI)
+                Prev.RETA(Contlin, 1.45, LinFim, 1.45, "0", EspLinhas)
+                Prev.RETA(Contlin, 2.85, LinFim, 2.85, "0", EspLinhas)
+                Prev.RETA(Contlin, 4.25, LinFim, 4.25, "0", EspLinhas)
+                Prev.RETA(Contlin, 5.6, LinFim, 5.6, "0", EspLinhas)
+                Prev.RETA(Contlin, 7.05, LinFim, 7.05, "0", EspLinhas)
+                Prev.RETA(Contlin, 10.25, LinFim, 10.25, "0", EspLinhas)
+                Prev.RETA(Contlin + 0.9, 11.25, LinFim, 11.25, "0", EspLinhas)
             End If
 
             Contlin = Contlin + 1.15

@@ -1,5 +1,4 @@
 Public Class frmClientes
-    Dim A As Long
     Dim Operacao As String
     Dim Da As New FirebirdSql.Data.FirebirdClient.FbDataAdapter
     Dim Dr As FirebirdSql.Data.FirebirdClient.FbDataReader

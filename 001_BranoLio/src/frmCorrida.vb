@@ -3,7 +3,6 @@ Imports DalteTia
 Imports BelneRex
 Public Class frmCorrida
     Public Id_Corrida As String
-    Private A As Long
     Private Operacao As String
     Private Dr As FbDataReader ' Cria um Data Reader
     Private Cn As FbConnection

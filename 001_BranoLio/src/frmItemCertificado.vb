@@ -73,7 +73,6 @@ Public Class frmItemCertificado
         cmdOK.Tag = ""
     End Sub
 
-    Private A As Long
 
     Private Operacao As String
 

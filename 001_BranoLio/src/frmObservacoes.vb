@@ -1,8 +1,6 @@
 Imports FirebirdSql.Data.FirebirdClient
 
 Public Class frmObservacoes
-    Dim Bol As Boolean
-    Dim A As Long
     Dim Operacao As String
     'Objetos de dados===========================
     Dim Dr As FbDataReader

@@ -3,7 +3,6 @@ Imports FirebirdSql.Data
 Imports DalteTia
 
 Public Class frmProdutos
-    Dim A As Long
     Dim Operacao As String
     Dim Dr As FbDataReader
     Dim Da As New FbDataAdapter

@@ -31,7 +31,6 @@ Public Class frmSQL
         Dim Conexao As FbConnection
         Dim Restricoes() As String = {"PRODUTOS", "PRODUTOS", "PRODUTOS"}
         Dim dt As DataTable
-        Dim III As Integer = 0
 
         ' The table name comes from the combo text; the "PRODUTOS" values above are always
         ' overwritten.

@@ -5,8 +5,6 @@ Imports System.Text
 Public Class frmBackup
 
     Private Sub frmBackup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Codificacao As System.Text.Encoding
-        Codificacao = Encoding.Unicode
         Dim strConfig As String
 
 
@@ -24,7 +22,7 @@ Public Class frmBackup
             fsConfig = System.IO.File.Open(strConfig, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             Dim srConfig As System.IO.StreamReader
             ' Must use the same Unicode encoding that cmdProcessar_Click writes with.
-            srConfig = New System.IO.StreamReader(fsConfig, Codificacao)
+            srConfig = New System.IO.StreamReader(fsConfig, Encoding.Unicode)
 
             Dim strCaminho As String
             strCaminho = srConfig.ReadLine
@@ -44,8 +42,6 @@ Public Class frmBackup
         End If
 
         Me.txtStatus.Text = ""
-        Dim Codificacao As Encoding
-        Codificacao = Encoding.Unicode
         Dim fsConfig As IO.FileStream
         Dim swConfig As IO.StreamWriter
         Dim strConfig As String
@@ -76,7 +72,7 @@ Public Class frmBackup
             MsgBox("Backup do banco de Dados efetuado com Sucesso!", MsgBoxStyle.Information)
             ' Vamos criar o arquivo de configuração
             fsConfig = System.IO.File.Open(strConfig, IO.FileMode.Create, IO.FileAccess.Write)
-            swConfig = New System.IO.StreamWriter(fsConfig, Codificacao)
+            swConfig = New System.IO.StreamWriter(fsConfig, Encoding.Unicode)
             swConfig.Write(txtNome.Text)
             swConfig.Close()
             fsConfig.Close()
@@ -116,7 +112,6 @@ Public Class frmBackup
         Dim strConfig As String
         Dim fsConfig As IO.FileStream
         Dim swConfig As IO.StreamWriter
-        Dim Codificacao As Encoding
 
         ' One value per line, in this fixed order, for the separate backup tool.
         strConfig = ModBranoLio.Data_Source & vbCrLf
@@ -127,7 +122,6 @@ Public Class frmBackup
         strConfig = strConfig & ModBranoLio.CAMINHOBANCO & vbCrLf
         strConfig = strConfig & txtNome.Text & vbCrLf
 
-        Codificacao = Encoding.Unicode
         strArquivoConfig = Application.StartupPath
         If strArquivoConfig.EndsWith("\") Then
             strArquivoConfig = strArquivoConfig & "WayBackupFB.cfg"
@@ -140,7 +134,7 @@ Public Class frmBackup
 
         Try
             fsConfig = System.IO.File.Open(strArquivoConfig, IO.FileMode.Create, IO.FileAccess.Write)
-            swConfig = New IO.StreamWriter(fsConfig, Codificacao)
+            swConfig = New IO.StreamWriter(fsConfig, Encoding.Unicode)
             swConfig.Write(strConfig)
             swConfig.Close()
             fsConfig.Close()

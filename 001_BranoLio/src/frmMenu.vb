@@ -233,7 +233,7 @@ Public Class frmMenu
         Me.mnuConfigurar.Visible = False
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdObservacoes.Click
+    Private Sub cmdObservacoes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdObservacoes.Click
         frmObservacoes.WindowState = FormWindowState.Normal
         frmObservacoes.BringToFront()
         frmObservacoes.Show()

@@ -316,12 +316,12 @@ Public Class frmWayPreview
     End Sub
     Private Sub txtZoom_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtZoom.KeyPress
         ' Moving focus to the print button raises LostFocus, which applies the typed zoom.
-        If Asc(e.KeyChar) = 13 Then
+        If Asc(e.KeyChar) = Keys.Enter Then
             e.Handled = True
             cmdImprimir.Focus()
             Exit Sub
         End If
-        If Not IsNumeric(e.KeyChar) And Not (Asc(e.KeyChar) = 8) Then
+        If Not IsNumeric(e.KeyChar) And Not (Asc(e.KeyChar) = Keys.Back) Then
             e.Handled = True
             e.KeyChar = Chr(0)
         End If

@@ -17,8 +17,8 @@ Public Class GaltaDex
     Private Ws_ColId As Integer = 0
     Private Ws_ColDescricao As Integer = 1
     Private Ws_StringConexao As String = "Provider=SQLOLEDB;networ library=DBMSSOCN;data source=127.0.0.1,1433;initial catalog=<BANCO>;UID=SA;PWD=;"
-    Private WS_NomeID As String = "Codigo"
-    Private WS_NomeDescricao As String = "Nome"
+    Private Ws_NomeID As String = "Codigo"
+    Private Ws_NomeDescricao As String = "Nome"
     Private Ws_Valido As Boolean
     Private Ws_RecordCount As Long
     Private Ws_LarguraBrowse As Single = 0
@@ -183,7 +183,7 @@ Public Class GaltaDex
             Return Ws_NomeID
         End Get
         Set(ByVal Value As String)
-            WS_NomeID = Value
+            Ws_NomeID = Value
         End Set
     End Property
 
@@ -192,7 +192,7 @@ Public Class GaltaDex
             Return Ws_NomeDescricao
         End Get
         Set(ByVal Value As String)
-            WS_NomeDescricao = Value
+            Ws_NomeDescricao = Value
         End Set
     End Property
 
@@ -376,7 +376,7 @@ Public Class GaltaDex
                    "Tente novamente com outro conteúdo.", MsgBoxStyle.OkOnly)
             Ws_Valido = False
         ElseIf Ds.Tables(0).Rows.Count = 1 Then
-            txtNome.Text = Ds.Tables(0).Rows(0).Item(WS_NomeDescricao).ToString
+            txtNome.Text = Ds.Tables(0).Rows(0).Item(Ws_NomeDescricao).ToString
             RaiseEvent AposLeitura()
             Ws_Valido = True
         ElseIf Ds.Tables(0).Rows.Count > 1000 Then
@@ -570,8 +570,8 @@ Public Class GaltaDex
                        "Tente novamente com outro conteúdo.", MsgBoxStyle.OkOnly)
                 Ws_Valido = False
             ElseIf Ds.Tables(0).Rows.Count = 1 Then
-                txtId.Text = Ds.Tables(0).Rows(0).Item(WS_NomeID).ToString
-                txtNome.Text = Ds.Tables(0).Rows(0).Item(WS_NomeDescricao).ToString
+                txtId.Text = Ds.Tables(0).Rows(0).Item(Ws_NomeID).ToString
+                txtNome.Text = Ds.Tables(0).Rows(0).Item(Ws_NomeDescricao).ToString
                 RaiseEvent AposLeitura()
                 Ws_Valido = True
             ElseIf Ds.Tables(0).Rows.Count > 1000 Then

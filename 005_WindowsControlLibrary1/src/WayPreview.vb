@@ -128,7 +128,7 @@ Public Class WayPreview
     ''' </summary>
     Sub Texto(ByVal Linha As Double, ByVal Coluna As Double, ByVal TamFonte As Integer, ByVal Alinhamento As String, ByVal Cor As String, ByVal Negrito As Integer, ByVal Italico As Integer, ByVal Sublinhado As Integer, ByVal Texto As String)
         Tabela.AddNew()
-        Tabela.fields("Fonte").value = "Arial"
+        Tabela.Fields("Fonte").value = "Arial"
         ' Every item belongs to the page that is current when it is added.
         Tabela.Fields("Pagina").value = NumeroPagina
         ' Tipo tells the item kinds apart (TXT, BOX, PIC, RET) and must fit its 5-character field.
@@ -156,7 +156,7 @@ Public Class WayPreview
 
     Sub TXT(ByVal Fonte As String, ByVal Linha As Double, ByVal Coluna As Double, ByVal TamFonte As Integer, ByVal Alinhamento As String, ByVal Cor As String, ByVal Negrito As Integer, ByVal Italico As Integer, ByVal Sublinhado As Integer, ByVal Texto As String)
         Tabela.AddNew()
-        Tabela.fields("Fonte").value = Fonte
+        Tabela.Fields("Fonte").value = Fonte
         Tabela.Fields("Pagina").value = NumeroPagina
         Tabela.Fields("Tipo").value = "TXT"
         Tabela.Fields("Linha").value = Linha * 10
@@ -206,7 +206,7 @@ Public Class WayPreview
 
     Sub PICT(ByVal Linha As Double, ByVal Coluna As Double, ByVal Altura As Double, ByVal Largura As Double, ByVal Localizacao As String)
         Tabela.AddNew()
-        Tabela.fields("Fonte").value = ""
+        Tabela.Fields("Fonte").value = ""
         Tabela.Fields("Pagina").value = NumeroPagina
         Tabela.Fields("Tipo").value = "PIC"
         Tabela.Fields("Linha").value = Linha * 10
@@ -216,8 +216,7 @@ Public Class WayPreview
         ' scaled by ten like the other coordinates.
         Tabela.Fields("LinhaFinal").value = Altura * 10
         Tabela.Fields("ColunaFinal").value = Largura * 10
-        Tabela.Fields("TamFonte").value = _
-            0
+        Tabela.Fields("TamFonte").value = 0
         Tabela.Fields("Cor").value = ""
         Tabela.Fields("Negrito").value = 0
         Tabela.Fields("Italico").value = 0

@@ -6,7 +6,6 @@ Public Class frmWayPreview
     Dim B1 As Bitmap
     Friend G1 As Graphics
     Dim PaginaAtual As Long
-    Dim PaginaFinal As Long
     ''' <summary>
     ''' Set on the first Activated event. The page buttons do nothing until then.
     ''' </summary>
@@ -15,12 +14,7 @@ Public Class frmWayPreview
     Dim OriginalWidth As Long
     Dim OriginalHeight As Long
 
-    ''' <summary>
-    ''' Activated fires each time the form regains focus, so the page total is re-read from the
-    ''' label every time.
-    ''' </summary>
     Private Sub frmWayPreview_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
-        PaginaFinal = lblTotPaginas.Text
         Abriu = True
     End Sub
     Private Sub frmWayPreview_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -268,7 +262,7 @@ Public Class frmWayPreview
             Picture1.Refresh()
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
 
         End Try
 
@@ -380,8 +374,7 @@ Public Class frmWayPreview
     ' Barra de rolar as paginas
     Private Sub cmdUltima_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUltima.Click
         If Not Abriu Then Exit Sub
-        ' The last-page check compares against the total in lblTotPaginas, not against
-        ' PaginaFinal.
+        ' The last-page check compares against the total in lblTotPaginas.
         If PaginaAtual = CLng(lblTotPaginas.Text) Then Exit Sub
         PaginaAtual = lblTotPaginas.Text
         lblPagina.Text = PaginaAtual.ToString

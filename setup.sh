@@ -20,7 +20,7 @@ sleep 2
 DB=${BRANOLIO_DB:-/var/lib/firebird/3.0/data/branolio.fdb}
 if [ ! -f "$DB" ]; then
     echo "create database 'localhost:$DB' user 'SYSDBA' password 'masterkey' default character set UTF8;" | isql-fb -q
-    isql-fb -q -user SYSDBA -password masterkey -i 001_BranoLio/db/BranoLio.sql "localhost:$DB"
+    isql-fb -q -user SYSDBA -password masterkey -i BranoLio/db/BranoLio.sql "localhost:$DB"
 fi
 
 # CUPS with the cups-pdf printer as the default: printed pages land as PDF files in ~/PDF.

@@ -6,7 +6,7 @@ dotnet build BranoLio.slnx -v q -nologo -clp:ErrorsOnly || { echo "0 passed, 1 f
 export BRANOLIO_TEST_DB=/tmp/branolio-test.fdb
 rm -f "$BRANOLIO_TEST_DB"
 echo "create database 'localhost:$BRANOLIO_TEST_DB' user 'SYSDBA' password 'masterkey' default character set UTF8;" | isql-fb -q
-isql-fb -q -user SYSDBA -password masterkey -i 001_BranoLio/db/BranoLio.sql "localhost:$BRANOLIO_TEST_DB"
+isql-fb -q -user SYSDBA -password masterkey -i BranoLio/db/BranoLio.sql "localhost:$BRANOLIO_TEST_DB"
 OUT=tests/BranoLio.Tests/bin/Debug/net48
 cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/* "$OUT"/
 # The runner is the process, so it takes the program's own settings (the web service's address).

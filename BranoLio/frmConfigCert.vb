@@ -1,10 +1,6 @@
 Imports System
 Imports System.Math
-Imports WayCrypt.cCrc32
-Imports WayCrypt
-Imports BranoLio.ConfigCert
 Imports BranoLio.ModBranoLio
-Imports BranoLio.tbFichaEmpresa
 
 Partial Public Class frmConfigCert
     Inherits System.Windows.Forms.Form
@@ -215,8 +211,7 @@ Partial Public Class frmConfigCert
 			TotPaginas = 1
 		Else
 			TotPaginas = Int(TotLin / 8)
-			Dim hh As Double = TotLin / 8
-			If hh <> 0 Then
+			If TotLin / 8 <> 0 Then
 				TotPaginas += 1
 			End If
 		End If

@@ -63,14 +63,13 @@ Public Class frmMenu
         Dim strPath As String
         Dim bs As FileStream
         Dim sr As StreamReader
-        ' Read as UTF-16 unless a byte order mark in the file says otherwise.
-        Dim utf16 As System.Text.Encoding = System.Text.Encoding.Unicode
         Dim aline As String
         ' Arquivo de Parametros
         strPath = ModBranoLio.AppPath() + "BranoLio.cfg"
         If System.IO.File.Exists(strPath) Then
             bs = File.Open(strPath, FileMode.Open, FileAccess.Read)
-            sr = New StreamReader(bs, utf16)
+            ' Read as UTF-16 unless a byte order mark in the file says otherwise.
+            sr = New StreamReader(bs, System.Text.Encoding.Unicode)
             ' LINHA 1 - SERVIDOR
             aline = sr.ReadLine()
             ModBranoLio.Data_Source = aline

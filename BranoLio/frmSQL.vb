@@ -5,7 +5,6 @@ Public Class frmSQL
     Private Sub frmSQL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Conexao As FbConnection
         Dim dt As DataTable
-        Dim Tabela As String = ""
 
         Try
             Conexao = New FbConnection(strConexao)

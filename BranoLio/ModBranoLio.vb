@@ -354,7 +354,7 @@ Module ModBranoLio
         Dim strFin As String = ""
         Dim strAtu As String
         Dim lngAtu As Int16
-        strAtu = Trim(CStr(strPad))
+        strAtu = Trim(strPad)
         For lngAtu = 1 To lngLen
             strFin = strFin + strAtu
         Next
@@ -565,7 +565,7 @@ Module ModBranoLio
             End If
             myCmd = Nothing
         Catch ex As Exception
-            MsgBox("Falha na leitura!" & vbNewLine & ex.Message.ToString)
+            MsgBox("Falha na leitura!" & vbNewLine & ex.Message)
             Return False
         End Try
     End Function
@@ -622,7 +622,7 @@ Module ModBranoLio
             End If
             myCmd = Nothing
         Catch ex As Exception
-            MsgBox("Falha na leitura!" & vbNewLine & ex.Message.ToString)
+            MsgBox("Falha na leitura!" & vbNewLine & ex.Message)
             Return False
         End Try
     End Function
@@ -661,7 +661,7 @@ Module ModBranoLio
                 Return False
             End If
         Catch ex As Exception
-            MsgBox("Falha na leitura!" & vbNewLine & ex.Message.ToString)
+            MsgBox("Falha na leitura!" & vbNewLine & ex.Message)
             Return False
         Finally
             ' The module-level adapter is disposed on every call and rebuilt on the next one.

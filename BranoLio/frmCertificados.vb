@@ -313,7 +313,7 @@ Public Class frmCertificados
             End If
 
         Catch Erro As Exception
-            MsgBox("Falha na leitura!" & vbCrLf & Erro.Message.ToString)
+            MsgBox("Falha na leitura!" & vbCrLf & Erro.Message)
             Busca_Registro = False
             Exit Function
         Finally
@@ -585,7 +585,7 @@ Public Class frmCertificados
             Catch Erro As Exception
                 Cmd.Transaction.Rollback()
                 Cn.Close()
-                MsgBox("Falha na gravação!" & vbCrLf & Erro.Message.ToString)
+                MsgBox("Falha na gravação!" & vbCrLf & Erro.Message)
                 Exit Sub
             End Try
 

@@ -393,7 +393,7 @@ Public Class frmClientes
             Catch ex As Exception
                 Cmd.Transaction.Rollback()
                 Cn.Close()
-                MsgBox("Falha na gravação!" + Chr(13) + Chr(10) + ex.Message.ToString)
+                MsgBox("Falha na gravação!" + Chr(13) + Chr(10) + ex.Message)
             End Try
         Catch ex2 As Exception
             MsgBox("Falha na conexão com o banco de dados!" + Chr(13) + Chr(10) + ex2.Message)

@@ -378,7 +378,7 @@ Public Class frmCorrida
             Catch ex As Exception
                 Cmd.Transaction.Rollback()
                 Cn.Close()
-                MsgBox("Falha na gravação!" & vbNewLine & ex.Message.ToString)
+                MsgBox("Falha na gravação!" & vbNewLine & ex.Message)
             End Try
         Catch ex As Exception
             ' The outer handler covers opening the connection and building the command. The inner

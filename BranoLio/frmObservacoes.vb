@@ -276,7 +276,7 @@ Public Class frmObservacoes
                 ' On failure the form stays in edit mode with the typed values, so the user can
                 ' save again or undo.
                 Cmd.Transaction.Rollback()          ''MUDANCA INCLUIDA PARA TRABALHAR COM TRANSACAO 11/01/2005
-                MsgBox("Falha na gravação!" & Chr(13) & Chr(10) & ex.Message.ToString)
+                MsgBox("Falha na gravação!" & Chr(13) & Chr(10) & ex.Message)
                 Exit Sub
             End Try
         Catch ex As Exception

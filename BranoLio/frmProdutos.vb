@@ -238,7 +238,7 @@ Public Class frmProdutos
             Catch ex As Exception
                 Cmd.Transaction.Rollback()
                 Cn.Close()
-                MsgBox("Falha na gravação!" & vbCrLf & ex.Message.ToString)
+                MsgBox("Falha na gravação!" & vbCrLf & ex.Message)
             End Try
         Catch ex As Exception
             MsgBox("Falha na conexão com o banco de dados!" & vbCrLf & ex.Message)

@@ -258,7 +258,7 @@ Public Class frmCertificados
 
         End If
 
-        If Trim(Logotipo) <> "" AndAlso InStr(Logotipo, "\") = 0 Then Logotipo = AppPath() & Logotipo
+        If Trim(Logotipo) <> "" AndAlso InStr(Logotipo, "\") = 0 AndAlso InStr(Logotipo, "/") = 0 Then Logotipo = AppPath() & Logotipo
 
 
     End Sub
@@ -856,7 +856,6 @@ Public Class frmCertificados
                 If Ds.Tables("Tabela").Rows(I).Item("TipoItem").ToString = "F" Then
                     seqfilhos = seqfilhos + 1
                     Prev.Texto(Contlin, 0.65, 7, "E", "0", 0, 0, 0, Trim(Str(qtdfilhos) + "/" + Trim(Str(seqfilhos))))
-                    Prev.Texto(Contlin, 13.5, 7, "E", "0", 0, 0, 0, Ds.Tables("Tabela").Rows(I).Item("Especificacao").ToString)
                 Else
                     qtdfilhos = qtdfilhos + 1
                     seqfilhos = 0
@@ -868,6 +867,7 @@ Public Class frmCertificados
                 If Trim(Me.ItensPadraoDim) <> "" Then
                     Prev.Texto(Contlin, 10.6, 7, "E", "0", 0, 0, 0, Ds.Tables("Tabela").Rows(I).Item("PadraoDim").ToString)
                 End If
+                Prev.Texto(Contlin, 13.5, 7, "E", "0", 0, 0, 0, Ds.Tables("Tabela").Rows(I).Item("Especificacao").ToString)
                 Prev.Texto(Contlin, 16.5, 7, "E", "0", 0, 0, 0, Ds.Tables("Tabela").Rows(I).Item("Corrida").ToString)
 
                 Contlin = Contlin + 0.4

@@ -45,6 +45,8 @@ Public Class frmItemCertificado
                 Grade.Rows(I).Selected = False
                 I = I + 1
             End While
+            ' Mono raises no RowEnter for a click on the current cell, so no cell stays current.
+            Grade.CurrentCell = Nothing
             cmdOK.Enabled = True
             If Trim(txtId_Corrida.Text) <> "" Then
                 For I = 0 To Grade.Rows.Count - 1

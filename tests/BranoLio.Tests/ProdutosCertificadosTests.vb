@@ -87,6 +87,10 @@ Public Class ProdutosCertificadosTests
         Banco.Executa("insert into CORRIDAS (ID_CORRIDA, ID_PRODUTO, ID_PESSOA, CORRIDA, ESPECIFICACAO, PADRAODIM, AN1, LIMESC) values (5, 1, 10, 'A123', 'SAE 1045', 'DIN 1013', '0,45', '350')")
         Dim Paginas As List(Of Bitmap) = Nothing
         Dim Textos As String = Nothing
+        Dim Logo As String = IO.Path.Combine(IO.Path.GetTempPath(), "logo-certificado.png")
+        Using Imagem As New Bitmap(40, 20)
+            Imagem.Save(Logo, Imaging.ImageFormat.Png)
+        End Using
         Ui.Run(Sub()
                    ModBranoLio.AjustaDataAbreviada()
                    Dim Config As New frmConfigCert
@@ -94,6 +98,8 @@ Public Class ProdutosCertificadosTests
                    Config.txtAn1.Text = "C %"
                    Config.txtLEsc1.Text = "ESCOAMENTO"
                    Config.txtRodTamLinha.Text = ""
+                   ' A logo by its full path, as the chooser gives it.
+                   Config.txtLogotipo.Text = Logo
                    Config.cmdGravar.PerformClick()
                    Config.Close()
                    Dim F As frmCertificados = Programa.Forms.frmCertificados
@@ -108,8 +114,11 @@ Public Class ProdutosCertificadosTests
                                                             Dim Item As frmItemCertificado = CType(I, frmItemCertificado)
                                                             Item.txtProduto.ID = "1"
                                                             Item.txtProduto.Refresh()
-                                                            Evento(Item.Grade, "OnRowEnter", New DataGridViewCellEventArgs(0, 0))
                                                             Item.txtQuantidade.Text = "10"
+                                                            Item.cmdOK.PerformClick()
+                                                            ' A click on the heat's first cell, the one the grid made current.
+                                                            Dim Celula As Rectangle = Item.Grade.GetCellDisplayRectangle(1, 0, False)
+                                                            Evento(Item.Grade, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, Celula.X + 5, Celula.Y + 5, 0))
                                                             Item.cmdOK.PerformClick()
                                                         End Sub)
                    F.cmdNovoItem.PerformClick()
@@ -134,7 +143,7 @@ Public Class ProdutosCertificadosTests
                                                    End Sub)
                    Paginas = PreviewTests.PaginasImpressas(Sub() F.cmdListagem.PerformClick())
                    Textos = PreviewTests.TextosDaPagina(1)
-                   Assert.Equal({"Configuração gravada!", "Desfazer a operação?"}, Ui.Mensagens.ToArray())
+                   Assert.Equal({"Configuração gravada!", "Selecione uma corrida!", "Desfazer a operação?"}, Ui.Mensagens.ToArray())
                    F.Close()
                    Programa.Forms.frmCertificados = Nothing
                End Sub)
@@ -142,7 +151,7 @@ Public Class ProdutosCertificadosTests
         Assert.Equal(5, CInt(Banco.Executa("select ID_CORRIDA from ITEMCERTIFICADO where ID_CERTIFICADO = 1")))
         Assert.Single(Paginas)
         Assert.True(PreviewTests.Escuros(Paginas(0)) > 0)
-        For Each Texto As String In {"CERTIFICADO DE QUALIDADE", "CLIFIN", "PED-77", "BARRA REDONDA", "A123", "DIN 1013", "C %", "0,45", "ESCOAMENTO", "350"}
+        For Each Texto As String In {"CERTIFICADO DE QUALIDADE", "CLIFIN", "PED-77", "BARRA REDONDA", "A123", "DIN 1013", "SAE 1045", "C %", "0,45", "ESCOAMENTO", "350"}
             Assert.Contains(Texto, Textos)
         Next
     End Sub
